@@ -1,0 +1,4 @@
+Partial Class BackupSelectionsFrm
+    Inherits System.Windows.Forms.Form
+
+End Class
