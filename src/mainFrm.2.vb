@@ -47,7 +47,7 @@ Partial Public Class mainFrm
             If bAdmin Then
                 ' Event ID 2001 and category 1 are fixed, so every entry from this method shares
                 ' them.
-                MyEventLog.WriteEntry(myEventLogString, EventLogEntryType.Warning, 2001, 1)
+                MyEventLog.WriteEntry(myEventLogString, EventLogEntryType.Warning, 2001, CShort(1))
             End If
             Return True
         Catch ex As Exception

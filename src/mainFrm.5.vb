@@ -385,6 +385,18 @@ Partial Public Class mainFrm
     End Sub
 
     ''' <summary>
+    ''' The BackupID of the selected HistoryView row whose Restorable column says "Yes", or 0.
+    ''' </summary>
+    Public Function restorableID() As Integer
+        restorableID = 0
+        For Each OLV As ListViewItem In HistoryView.SelectedItems
+            If OLV.SubItems(6).Text = "Yes" Then
+                restorableID = CInt(OLV.SubItems(0).Text)
+            End If
+        Next
+    End Function
+
+    ''' <summary>
     ''' Deletes this machine's and user's BackupTbl rows with StatusID 0 on every close attempt,
     ''' including ones that only hide the form.
     ''' </summary>

@@ -478,6 +478,33 @@ Partial Public Class mainFrm
 
     End Function
     ''' <summary>
+    ''' A client takes the server's settings from ServerInfoTbl in the central database at ServerPath.
+    ''' </summary>
+    Public Function ConfigureClient() As Boolean
+        Dim cn As New OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & My.Settings.ServerPath & "\xdto.mdb;Persist Security Info=True")
+        Dim cmd As New OleDb.OleDbCommand
+        Dim dr As OleDb.OleDbDataReader
+        cn.Open()
+        cmd.Connection = cn
+        cmd.CommandText = "select * from ServerInfoTbl"
+        cmd.CommandType = CommandType.Text
+        dr = cmd.ExecuteReader
+        ConfigureClient = False
+        Do While dr.Read()
+            My.Settings.srvBackupPath = dr("BackupPath")
+            My.Settings.DaysToKeep = dr("DaysToKeep")
+            My.Settings.srvEnforceBackup = dr("EnforceSelections") <> 0
+            My.Settings.srvEnforceSchedule = dr("EnforceSchedules") <> 0
+            My.Settings.srvEnforceCanExit = dr("CanUnload") <> 0
+            ConfigureClient = True
+        Loop
+        dr.Close()
+        cmd.Dispose()
+        cn.Close()
+        My.Settings.Save()
+    End Function
+
+    ''' <summary>
     ''' True only when the Run value exists and is non-empty. Its path is not checked.
     ''' </summary>
     Public Function IsInStartUp() As Boolean

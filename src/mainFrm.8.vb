@@ -36,9 +36,9 @@ Partial Public Class mainFrm
                     objItems = objInfo.ExecQuery(strQuery)
 
                     For Each objComputer In objItems
-                        My.Settings.myDomain = ConvertDBNUllToString(objComputer.domain)
-                        My.Settings.myWorkGroup = ConvertDBNUllToString(objComputer.workgroup)
-                        My.Settings.PartOfDomain = UCase(ConvertDBNUllToString(objComputer.partofdomain))
+                        My.Settings.myDomain = registrationFrm.ConvertDBNUllToString(objComputer.domain)
+                        My.Settings.myWorkGroup = registrationFrm.ConvertDBNUllToString(objComputer.workgroup)
+                        My.Settings.PartOfDomain = UCase(registrationFrm.ConvertDBNUllToString(objComputer.partofdomain))
                     Next
                     My.Settings.Save()
 
@@ -151,7 +151,7 @@ Partial Public Class mainFrm
                     For Each objItems In colItems
                         If objItems.IPEnabled Then
                             strQuery = objItems.IPAddress(0)
-                            myMACAddress = ConvertDBNUllToString(objItems.MACAddress)
+                            myMACAddress = registrationFrm.ConvertDBNUllToString(objItems.MACAddress)
                             If myMACAddress <> "NULL" Then Exit For
 
                         End If
