@@ -31,7 +31,7 @@ Partial Public Class mainFrm
         Dim SQLstr As String
         Dim RosterCount As Integer
         Dim srvBackupFolder As String = ""
-        oConn = New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & My.Settings.ServerPath & "\jalvilix.mdb;Persist Security Info=True")
+        oConn = New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & My.Settings.ServerPath & "\xdto.mdb;Persist Security Info=True")
         oCmd = New OleDbCommand
         restoreID = restorableID()
         SQLstr = ""
@@ -404,7 +404,7 @@ Partial Public Class mainFrm
 
         Dim uDTOName() As String = Split(My.User.Name, "\")
         Dim oCmdBuilder As OleDbCommand
-        Dim oConn As OleDbConnection = New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & My.Settings.ServerPath & "\jalvilix.mdb;Persist Security Info=True")
+        Dim oConn As OleDbConnection = New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & My.Settings.ServerPath & "\xdto.mdb;Persist Security Info=True")
         oCmdBuilder = New OleDbCommand
         Dim SQLstr As String = ""
 
