@@ -3,8 +3,9 @@
 set -e
 cd "$(dirname "$0")"
 dotnet build Tests.vbproj -nologo -v q
+source ../stubs/hosts.sh
+trap 'kill $registration_server 2>/dev/null' EXIT
 cd bin/Debug/net48
-export MONO_IOMAP=all
 log=$(mktemp)
 set +e
 xvfb-run -a mono xunit.console.exe Tests.dll -noshadow -noappdomain -parallel none 2>&1 | tee "$log"

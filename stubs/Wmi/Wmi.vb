@@ -1,0 +1,65 @@
+' Stand-in for WMI's scripting objects (WbemScripting.SWbemLocator and what its queries return).
+' It answers from this machine's own network interfaces and names and serves this machine only:
+' it commands no other machine, so a connection to any other is refused.
+Imports System.Net.NetworkInformation
+Imports System.Net.Sockets
+Imports System.Runtime.InteropServices
+Imports System.Text.RegularExpressions
+
+<ProgId("WbemScripting.SWbemLocator")>
+Public Class SWbemLocator
+
+    Public Function ConnectServer(Optional ByVal server As String = ".", Optional ByVal [namespace] As String = "root\cimv2") As SWbemServices
+        If server <> "" AndAlso server <> "." AndAlso String.Compare(server, "localhost", True) <> 0 AndAlso String.Compare(server, Environment.MachineName, True) <> 0 Then
+            Throw New COMException("The RPC server is unavailable. (" & server & ")")
+        End If
+        Return New SWbemServices
+    End Function
+End Class
+
+Public Class SWbemServices
+
+    ''' <summary>Answers "SELECT * FROM class" for the classes the program asks for.</summary>
+    Public Function ExecQuery(ByVal query As String) As List(Of Object)
+        Dim items As New List(Of Object)
+        Select Case Regex.Match(query, "from\s+(\w+)", RegexOptions.IgnoreCase).Groups(1).Value.ToLower
+            Case "win32_networkadapterconfiguration"
+                For Each nic As NetworkInterface In NetworkInterface.GetAllNetworkInterfaces()
+                    If nic.NetworkInterfaceType <> NetworkInterfaceType.Loopback Then items.Add(New Win32_NetworkAdapterConfiguration(nic))
+                Next
+            Case "win32_computersystem"
+                items.Add(New Win32_ComputerSystem)
+        End Select
+        Return items
+    End Function
+End Class
+
+Public Class Win32_NetworkAdapterConfiguration
+    Public ReadOnly IPEnabled As Boolean
+    Public ReadOnly IPAddress As Object
+    Public ReadOnly MACAddress As Object
+
+    Friend Sub New(ByVal nic As NetworkInterface)
+        Dim addresses As New List(Of String)
+        For Each a As UnicastIPAddressInformation In nic.GetIPProperties().UnicastAddresses
+            If a.Address.AddressFamily = AddressFamily.InterNetwork Then addresses.Add(a.Address.ToString)
+        Next
+        IPEnabled = nic.OperationalStatus = OperationalStatus.Up AndAlso addresses.Count > 0
+        IPAddress = If(addresses.Count > 0, addresses.ToArray, DBNull.Value)
+        Dim mac As Byte() = nic.GetPhysicalAddress().GetAddressBytes()
+        MACAddress = If(mac.Length = 0, DBNull.Value, String.Join(":", Array.ConvertAll(mac, Function(b) b.ToString("X2"))))
+    End Sub
+End Class
+
+Public Class Win32_ComputerSystem
+    Public ReadOnly Domain As String
+    Public ReadOnly Workgroup As Object
+    Public ReadOnly PartOfDomain As Boolean
+
+    Friend Sub New()
+        Dim domainName As String = IPGlobalProperties.GetIPGlobalProperties().DomainName
+        PartOfDomain = domainName <> ""
+        Domain = If(PartOfDomain, domainName, "WORKGROUP")
+        Workgroup = If(PartOfDomain, DBNull.Value, CObj("WORKGROUP"))
+    End Sub
+End Class
