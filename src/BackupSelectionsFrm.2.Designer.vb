@@ -1418,7 +1418,6 @@ Partial Class BackupSelectionsFrm
         '
         Me.BSBackupDB.DataMember = "BackupItems"
         Me.BSBackupDB.DataSource = Me.XdtoDataSet1
-        Me.BSBackupDB.Sort = "msapplicationid, option"
         '
         'BackupItemsRS
         '
@@ -1534,6 +1533,7 @@ Partial Class BackupSelectionsFrm
         CType(Me.PictureBox13, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.XdtoDataSet1, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.BSBackupDB, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.BSBackupDB.Sort = "msapplicationid, option"
         Me.ResumeLayout(False)
         Me.PerformLayout()
 

@@ -290,9 +290,7 @@ Partial Public Class BackupSelectionsFrm
 
     Function ClearTheList(ListName As ListView) As Boolean
         'Clears ALL items from a certain listview
-        For Each Item As ListViewItem In ListName.Items
-            Item.Remove()
-        Next
+        ListName.Items.Clear()
         ClearTheList = True
     End Function
 

@@ -16,9 +16,7 @@ Public Class RemindOfficeOpenFrm
     ''' </summary>
     Function refreshOappsList() As Boolean
         Dim oItem As ListViewItem
-        For Each oItem In oAppsList.Items
-            oItem.Remove()
-        Next
+        oAppsList.Items.Clear()
         Dim p As New System.Diagnostics.Process
 
         For Each p In System.Diagnostics.Process.GetProcesses

@@ -55,9 +55,7 @@ Partial Public Class mainFrm
                         FirstWeekOfYear.Jan1)
 
         'First clear the current ListView to make sure all are refreshed if latest is selected
-        For Each lstItem In HistoryView.Items
-            lstItem.Remove()
-        Next
+        HistoryView.Items.Clear()
 
         cnnCnnStr.Open()
 

@@ -27,10 +27,11 @@ Partial Public Class xdtoDataSet
 
         Public Sub New()
             MyBase.New("BackupItems")
+            ' Named as BackupSelectionsFrm's sort names them, which Mono matches by case.
             Columns.Add("ItemID", GetType(Integer))
-            Columns.Add("Option", GetType(String))
+            Columns.Add("option", GetType(String))
             Columns.Add("isSelected", GetType(Integer))
-            Columns.Add("MSApplicationID", GetType(Integer))
+            Columns.Add("msapplicationid", GetType(Integer))
             Columns.Add("ItemAffected", GetType(String))
             Columns.Add("ToolTip", GetType(String))
             Columns.Add("LocTypeID", GetType(Integer))

@@ -22,3 +22,43 @@ Public Class BackupTests
         Assert.Contains("""UserName""=""Backup Test " & w.Folder & """", obk)
     End Sub
 End Class
+
+''' <summary>Restoring a set (job 4), behind the licence, and the scheduled backup (job 10).</summary>
+Public Class RestoreAndScheduleTests
+
+    <Fact>
+    Public Sub RestoreOfTheSelectedSetPutsAChangedSettingsFileBack()
+        Dim w As New World(registered:=True)
+        Dim template = w.Roaming & "\Templates\Normal.dotm"
+        Directory.CreateDirectory(w.Roaming & "\Templates")
+        File.WriteAllText(template, "original")
+        Using d As New Dialogs()
+            Dim f = w.Start()
+            f.BackupBtn.PerformClick()
+            File.WriteAllText(template, "changed")
+            f.HistoryView.Items(0).Selected = True
+            Assert.True(f.RestoreBtn.Enabled)
+            f.RestoreBtn.PerformClick()
+            Assert.Contains("Your Office 2007 Settings restore was successful.", d.Seen)
+        End Using
+        Assert.Equal("original", File.ReadAllText(template))
+    End Sub
+
+    <Fact>
+    Public Sub TheTimerBacksUpAtNextBackupDateAndRollsTheDateForward()
+        Dim w As New World(registered:=True)
+        Using d As New Dialogs()
+            Dim f = w.Start()
+            World.Settings.AutoBackup = True
+            World.Settings.Schedule = 1
+            World.Settings.SchedulePart2 = "3"
+            World.Settings.SchedulePart3 = "AM"
+            World.Settings.NextBackupDate = Now.AddSeconds(-1)
+            f.ConfigureWindowOptions()
+            f.AutoBackupTimer.Interval = 100
+            World.WaitFor(Function() World.Settings.NextBackupDate > Now)
+            Assert.Single(w.Query("select BackupID from BackupTbl where StatusID = 1"))
+            Assert.Equal(Today.AddDays(1).AddHours(3), World.Settings.NextBackupDate)
+        End Using
+    End Sub
+End Class

@@ -66,11 +66,21 @@ Friend Class World
         Application.DoEvents()
         If registered Then
             Settings.ProductRegistered = True
-            Settings.LicensedVersionTxt = "Registered Professional Edition"
+            Settings.LicensedVersionTxt = If(Settings.ProductToInstall = "0", "Registered Enterprise Edition (Server)", "Registered Professional Edition")
+            If Settings.ProductToInstall = "0" Then f.TCMain.TabPages.Add(f.TabAdminsitrator)
             f.ConfigureWindowOptions()
         End If
         Return f
     End Function
+
+    ''' <summary>Lets the message loop run until the condition holds, for ten seconds at most.</summary>
+    Public Shared Sub WaitFor(ByVal condition As Func(Of Boolean))
+        Dim until As Date = Now.AddSeconds(10)
+        While Not condition() AndAlso Now < until
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        End While
+    End Sub
 
     ''' <summary>Runs a query on the central database and gives the first column of each row.</summary>
     Public Function Query(ByVal sql As String) As List(Of String)
@@ -89,7 +99,7 @@ End Class
 
 ''' <summary>
 ''' Answers the modal windows that come up while it lives: each gets the next reply given, or, when
-''' none is left, its OK or Yes button (another window is closed). What each said is kept.
+''' none is waiting, its OK or Yes button (another window is closed). What each said is kept.
 ''' </summary>
 Public Class Dialogs
     Implements IDisposable
@@ -99,10 +109,9 @@ Public Class Dialogs
     Private ReadOnly handled As New List(Of Form)
     Private WithEvents ticker As New Timer With {.Interval = 100, .Enabled = True}
 
-    Public Sub New(ParamArray replies() As Action(Of Form))
-        For Each r In replies
-            Me.replies.Enqueue(r)
-        Next
+    ''' <summary>Gives the next modal window this reply.</summary>
+    Public Sub Reply(ByVal reply As Action(Of Form))
+        replies.Enqueue(reply)
     End Sub
 
     ''' <summary>A reply that clicks the button of the given text.</summary>
@@ -126,7 +135,8 @@ Public Class Dialogs
                 Dim message = f.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
                 Seen.Add(If(message IsNot Nothing, CStr(message.GetValue(f)), f.Name))
                 If replies.Count > 0 Then
-                    replies.Dequeue()(f)
+                    ' Run from the window's message queue, so that the windows it opens are answered too.
+                    f.BeginInvoke(replies.Dequeue(), f)
                 ElseIf FindButton(f, "OK") IsNot Nothing Then
                     FindButton(f, "OK").PerformClick()
                 ElseIf FindButton(f, "Yes") IsNot Nothing Then

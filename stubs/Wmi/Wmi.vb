@@ -19,10 +19,20 @@ End Class
 
 Public Class SWbemServices
 
-    ''' <summary>Answers "SELECT * FROM class" for the classes the program asks for.</summary>
+    ''' <summary>
+    ''' Answers "SELECT * FROM class [WHERE Name = 'name']" for the classes the program asks for.
+    ''' </summary>
     Public Function ExecQuery(ByVal query As String) As List(Of Object)
         Dim items As New List(Of Object)
+        Dim name As String = Regex.Match(query, "where\s+name\s*=\s*'(.*)'", RegexOptions.IgnoreCase).Groups(1).Value.Replace("\\", "\")
         Select Case Regex.Match(query, "from\s+(\w+)", RegexOptions.IgnoreCase).Groups(1).Value.ToLower
+            Case "cim_datafile"
+                If IO.File.Exists(name) Then items.Add(New CIM_DataFile(name))
+            Case "win32_process"
+                For Each p As Process In Process.GetProcesses()
+                    Dim item As New Win32_Process(p)
+                    If name = "" OrElse String.Compare(item.Name, name, True) = 0 Then items.Add(item)
+                Next
             Case "win32_networkadapterconfiguration"
                 For Each nic As NetworkInterface In NetworkInterface.GetAllNetworkInterfaces()
                     If nic.NetworkInterfaceType <> NetworkInterfaceType.Loopback Then items.Add(New Win32_NetworkAdapterConfiguration(nic))
@@ -31,6 +41,43 @@ Public Class SWbemServices
                 items.Add(New Win32_ComputerSystem)
         End Select
         Return items
+    End Function
+
+    Public Function [Get](ByVal className As String) As Object
+        If String.Compare(className, "Win32_Process", True) = 0 Then Return New Win32_Process(Nothing)
+        Throw New COMException("Not found (" & className & ")")
+    End Function
+End Class
+
+Public Class CIM_DataFile
+    Public ReadOnly Name As String
+    Public ReadOnly Version As String
+
+    Friend Sub New(ByVal path As String)
+        Name = path
+        Version = FileVersionInfo.GetVersionInfo(path).FileVersion
+    End Sub
+End Class
+
+''' <summary>A running process; a .NET program runs under Mono here, and is named for its assembly.</summary>
+Public Class Win32_Process
+    Public ReadOnly Name As String
+    Public ReadOnly ProcessId As Integer
+
+    Friend Sub New(ByVal p As Process)
+        If p Is Nothing Then Return
+        ProcessId = p.Id
+        Name = p.ProcessName & ".exe"
+    End Sub
+
+    ''' <summary>Starts a command line: 0 and the new process's id, or 9 when its program is not found.</summary>
+    Public Function Create(ByVal commandLine As String, ByVal currentDirectory As Object, ByVal startup As Object, ByRef processId As Integer) As Integer
+        Try
+            processId = Process.Start(WScriptShell.StartInfoOf(commandLine)).Id
+            Return 0
+        Catch ex As ComponentModel.Win32Exception
+            Return 9
+        End Try
     End Function
 End Class
 

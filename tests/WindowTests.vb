@@ -1,0 +1,112 @@
+Imports System.IO
+Imports O2007SBUWPro
+
+''' <summary>The main window's dialogs and exits (jobs 7, 8, 9, 11 and 18).</summary>
+Public Class WindowTests
+
+    <Fact>
+    Public Sub AdvancedSelectionsAppliesTicksAndSavesThemAsDefault()
+        Dim w As New World()
+        Using d As New Dialogs()
+            Dim f = w.Start()
+            d.Reply(Sub(frm)
+                  Dim b = CType(frm, BackupSelectionsFrm)
+                  b.SelectNoneBtn.PerformClick()
+                  b.bu0List.Items(0).Checked = True
+                  b.ApplyButton.PerformClick()
+                  b.SaveAsDefaultBtn.PerformClick()
+                  b.CloseFrmBtn.PerformClick()
+              End Sub)
+            f.BU_AdvancedBtn.PerformClick()
+        End Using
+        Dim id = World.Settings.InProgressID
+        Assert.NotEqual(0, id)
+        Assert.Equal({"2"}, w.Query("select BackupItemID from BackupDetailsTbl where isSelected <> 0 and BackupID = " & id))
+        Assert.Equal(31, w.Query("select BackupItemID from BackupDetailsTbl where BackupID = " & id).Count)
+        Assert.Equal({"2"}, w.Query("select BackupItemID from BackupDefaultsTbl where isSelected <> 0 and MachineID = '" & World.Machine & "' and UserID = '" & World.User & "'"))
+    End Sub
+
+    <Fact>
+    Public Sub ImportRefusesAnEmptyPathAndCataloguesAFolderHoldingASet()
+        Dim w As New World()
+        Dim imported = w.Folder & "/Imported"
+        Directory.CreateDirectory(imported & "/OTHERPC/9-1152026/9-BUTemplates")
+        Using d As New Dialogs()
+            Dim f = w.Start()
+            d.Reply(Sub(frm)
+                  Dim i = CType(frm, importFrm)
+                  i.ImportBtn.PerformClick()
+                  i.BackupLocationTxt.Text = imported
+                  i.ImportBtn.PerformClick()
+                  i.CloseBtn.PerformClick()
+              End Sub)
+            f.ImportToolStripMenuItem.PerformClick()
+            Assert.Contains("Invalid Backups Folder Selected. You can try selecting a different path.", d.Seen)
+            Assert.Contains("The selected Backups Folder has been successfully imported.", d.Seen)
+        End Using
+        Assert.Equal({imported & "\OTHERPC\9-1152026"}, w.Query("select BackupPath from BackupTbl where MachineID = 'OTHERPC'"))
+    End Sub
+
+    <Fact>
+    Public Sub OptionsApplyRefusesARootFolderAndStoresTheScheduleAndBackupsFolder()
+        Dim w As New World(registered:=True)
+        Dim other = w.Folder & "\OtherBackups"
+        Using d As New Dialogs()
+            Dim f = w.Start()
+            d.Reply(Sub(frm)
+                  Dim o = CType(frm, OptionsFrm)
+                  o.AutoPerformBtn.Checked = True
+                  o.eTime.SelectedItem = "7"
+                  o.eAMPM.SelectedItem = "PM"
+                  o.BackupLocationTxt.Text = "C:\"
+                  o.ApplyBtn.PerformClick()
+                  o.BackupLocationTxt.Text = other
+                  o.ApplyBtn.PerformClick()
+                  o.Button1.PerformClick()
+              End Sub)
+            f.OptionsToolStripMenuItem.PerformClick()
+            Assert.Contains("You may not use a root folder for backups.", d.Seen)
+        End Using
+        Assert.True(World.Settings.AutoBackup)
+        Assert.Equal(Today.AddDays(1).AddHours(19), World.Settings.NextBackupDate)
+        Assert.Equal(other, World.Settings.srvBackupPath)
+    End Sub
+
+    <Fact>
+    Public Sub StopScheduleAndExitTurnsAutoBackupOffAndCloses()
+        Dim w As New World()
+        Using d As New Dialogs()
+            Dim f = w.Start()
+            World.Settings.AutoBackup = True
+            f.ConfigureWindowOptions()
+            f.SSAXToolStripMenuItem.PerformClick()
+            Assert.False(World.Settings.AutoBackup)
+            Assert.True(f.IsDisposed)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AdminClientSettingsReachServerInfoAndConfigureClientReadsThemBack()
+        Dim w As New World(registered:=True)
+        World.Settings("ProductToInstall") = "0"
+        w.Query("insert into ServerInfoTbl (ServerName, ServerPath, BackupPath, DaysToKeep, EnforceSelections, EnforceSchedules, CanUnload, DailyReport) values ('SRV', '" & World.AppDir & "', '" & w.Backups & "', 5, 0, 0, 0, 0)")
+        Using d As New Dialogs()
+            Dim f = w.Start()
+            f.TCMain.SelectedTab = f.TabAdminsitrator
+            f.TCNetEditionConfig.SelectedTab = f.pageClientConfig
+            f.srvEnforceSelectionsChk.Checked = True
+            f.srvEnforceScheduleChk.Checked = True
+            f.srvEnforceCanExitChk.Checked = False
+            f.srvDaysToKeep.SelectedItem = "3"
+            f.saveClientBtn.PerformClick()
+            Assert.Equal({"-1|-1|0|3"}, w.Query("select EnforceSelections || '|' || EnforceSchedules || '|' || CanUnload || '|' || DaysToKeep from ServerInfoTbl"))
+            World.Settings.DaysToKeep = 7
+            World.Settings.srvEnforceBackup = False
+            f.ConfigureClient()
+            Assert.Equal(3, World.Settings.DaysToKeep)
+            Assert.True(World.Settings.srvEnforceBackup)
+            Assert.True(World.Settings.srvEnforceSchedule)
+            Assert.False(World.Settings.srvEnforceCanExit)
+        End Using
+    End Sub
+End Class
