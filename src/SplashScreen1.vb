@@ -33,4 +33,11 @@ Public NotInheritable Class SplashScreen1
         System.Windows.Forms.Application.EnableVisualStyles()
     End Sub
 
+    ''' <summary>
+    ''' Shown as the about box from Help, it closes on a click.
+    ''' </summary>
+    Private Sub SplashScreen1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Click
+        Close()
+    End Sub
+
 End Class

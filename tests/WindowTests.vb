@@ -86,7 +86,7 @@ Public Class WindowTests
     End Sub
 
     <Fact>
-    Public Sub AdminClientSettingsReachServerInfoAndConfigureClientReadsThemBack()
+    Public Sub AdminClientSettingsReachServerInfoAndTheServerScansItself()
         Dim w As New World(registered:=True)
         World.Settings("ProductToInstall") = "0"
         w.Query("insert into ServerInfoTbl (ServerName, ServerPath, BackupPath, DaysToKeep, EnforceSelections, EnforceSchedules, CanUnload, DailyReport) values ('SRV', '" & World.AppDir & "', '" & w.Backups & "', 5, 0, 0, 0, 0)")
@@ -107,6 +107,11 @@ Public Class WindowTests
             Assert.True(World.Settings.srvEnforceBackup)
             Assert.True(World.Settings.srvEnforceSchedule)
             Assert.False(World.Settings.srvEnforceCanExit)
+            f.Button10.PerformClick()
+            f.GridSystems.Items(0).Selected = True
+            f.ScanMachineBtn.PerformClick()
+            Assert.Equal({World.Machine, "Yes", "Yes"}, {f.GridSystems.Items(0).Text, f.GridSystems.Items(0).SubItems(2).Text, f.GridSystems.Items(0).SubItems(3).Text})
+            Assert.False(f.ClientInstallBtn.Enabled)
         End Using
     End Sub
 End Class
