@@ -82,12 +82,16 @@ Friend Class World
         End While
     End Sub
 
-    ''' <summary>Runs a query on the central database and gives the first column of each row.</summary>
-    Public Function Query(ByVal sql As String) As List(Of String)
+    ''' <summary>Runs a query on the central database, values bound to its "?" in order, and gives the first column of each row.</summary>
+    Public Function Query(ByVal sql As String, ByVal ParamArray values() As Object) As List(Of String)
         Dim result As New List(Of String)
         Using cn As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & AppDir & "xdto.mdb")
             cn.Open()
-            Using cmd As New Mono.Data.Sqlite.SqliteCommand(sql, cn), r = cmd.ExecuteReader()
+            Dim cmd As New Mono.Data.Sqlite.SqliteCommand(sql, cn)
+            For Each v In values
+                cmd.Parameters.Add(New Mono.Data.Sqlite.SqliteParameter With {.Value = v})
+            Next
+            Using r = cmd.ExecuteReader()
                 While r.Read()
                     result.Add(r.GetValue(0).ToString)
                 End While

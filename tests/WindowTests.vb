@@ -21,9 +21,9 @@ Public Class WindowTests
         End Using
         Dim id = World.Settings.InProgressID
         Assert.NotEqual(0, id)
-        Assert.Equal({"2"}, w.Query("select BackupItemID from BackupDetailsTbl where isSelected <> 0 and BackupID = " & id))
-        Assert.Equal(31, w.Query("select BackupItemID from BackupDetailsTbl where BackupID = " & id).Count)
-        Assert.Equal({"2"}, w.Query("select BackupItemID from BackupDefaultsTbl where isSelected <> 0 and MachineID = '" & World.Machine & "' and UserID = '" & World.User & "'"))
+        Assert.Equal({"2"}, w.Query("select BackupItemID from BackupDetailsTbl where isSelected <> 0 and BackupID = ?", id))
+        Assert.Equal(31, w.Query("select BackupItemID from BackupDetailsTbl where BackupID = ?", id).Count)
+        Assert.Equal({"2"}, w.Query("select BackupItemID from BackupDefaultsTbl where isSelected <> 0 and MachineID = ? and UserID = ?", World.Machine, World.User))
     End Sub
 
     <Fact>
@@ -89,7 +89,7 @@ Public Class WindowTests
     Public Sub AdminClientSettingsReachServerInfoAndTheServerScansItself()
         Dim w As New World(registered:=True)
         World.Settings("ProductToInstall") = "0"
-        w.Query("insert into ServerInfoTbl (ServerName, ServerPath, BackupPath, DaysToKeep, EnforceSelections, EnforceSchedules, CanUnload, DailyReport) values ('SRV', '" & World.AppDir & "', '" & w.Backups & "', 5, 0, 0, 0, 0)")
+        w.Query("insert into ServerInfoTbl (ServerName, ServerPath, BackupPath, DaysToKeep, EnforceSelections, EnforceSchedules, CanUnload, DailyReport) values ('SRV', ?, ?, 5, 0, 0, 0, 0)", World.AppDir, w.Backups)
         Using d As New Dialogs()
             Dim f = w.Start()
             f.TCMain.SelectedTab = f.TabAdminsitrator
