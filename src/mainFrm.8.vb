@@ -340,11 +340,11 @@ Partial Public Class mainFrm
                     SomethingOpen = True
                 Case "outlook"
                     SomethingOpen = True
-                Case "access"
+                Case "msaccess"
                     SomethingOpen = True
                 Case "infopath"
                     SomethingOpen = True
-                Case "powerpoint"
+                Case "powerpnt"
                     SomethingOpen = True
                 Case "winproj"
                     SomethingOpen = True

@@ -125,7 +125,7 @@ Public Class Dialogs
 
     Public Shared Function FindButton(ByVal parent As Control, ByVal text As String) As Button
         For Each c As Control In parent.Controls
-            If TypeOf c Is Button AndAlso c.Text.Replace("&", "") = text Then Return CType(c, Button)
+            If TypeOf c Is Button AndAlso String.Equals(c.Text.Replace("&", ""), text, StringComparison.OrdinalIgnoreCase) Then Return CType(c, Button)
             Dim inner = FindButton(c, text)
             If inner IsNot Nothing Then Return inner
         Next

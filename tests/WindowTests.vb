@@ -114,4 +114,83 @@ Public Class WindowTests
             Assert.False(f.ClientInstallBtn.Enabled)
         End Using
     End Sub
+    <Fact>
+    Public Sub ExitWithAutoBackupTellsOnceHidesToTheTrayAndDropsInProgressRows()
+        Dim w As New World()
+        Using d As New Dialogs()
+            Dim f = w.Start()
+            World.Settings.AutoBackup = True
+            w.Query("insert into BackupTbl (MachineID, UserID, StatusID, BackupType, SelectAll, BackupPath) values (?, ?, 0, 0, 1, 'x')", World.Machine, World.User)
+            d.Reply(Sub(frm)
+                        CType(frm, ExitResponse).RemindAgainChk.Checked = True
+                        CType(frm, ExitResponse).OK_Button.PerformClick()
+                    End Sub)
+            f.ExitBtn.PerformClick()
+            Assert.False(World.Settings.ExitReminder)
+            Assert.False(f.Visible)
+            Assert.False(f.IsDisposed)
+            Assert.Empty(w.Query("select BackupID from BackupTbl where StatusID = 0"))
+            f.BackupWizardToolStripMenuItem.PerformClick()
+            Assert.True(f.Visible)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub OfficeOpenDisablesBackupUntilRetryFindsItClosed()
+        Dim w As New World(registered:=True)
+        File.Copy("/bin/sleep", w.Folder & "/POWERPNT")
+        Shell("chmod +x """ & w.Folder & "/POWERPNT""", AppWinStyle.Hide, True)
+        Dim office = Process.Start(w.Folder & "/POWERPNT", "60")
+        Dim listed As New List(Of String)
+        Dim listedAfterRetry As Integer = -1
+        Try
+            Using d As New Dialogs()
+                Dim f = w.Start()
+                Assert.False(f.BackupBtn.Enabled)
+                Assert.True(f.retryBtn.Visible)
+                d.Reply(Sub(frm)
+                            Dim r = CType(frm, RemindOfficeOpenFrm)
+                            For Each item As ListViewItem In r.oAppsList.Items
+                                listed.Add(item.Text)
+                            Next
+                            office.Kill()
+                            office.WaitForExit()
+                            r.retryBtn.PerformClick()
+                            listedAfterRetry = r.oAppsList.Items.Count
+                            r.okBtn.PerformClick()
+                        End Sub)
+                O2007SBUWPro.My.MyProject.Forms.RemindOfficeOpenFrm.ShowDialog(f)
+                Assert.Equal({"Microsoft PowerPoint"}, listed)
+                Assert.Equal(0, listedAfterRetry)
+                f.retryBtn.PerformClick()
+                Assert.True(f.BackupBtn.Enabled)
+                Assert.False(f.retryBtn.Visible)
+            End Using
+        Finally
+            If Not office.HasExited Then office.Kill()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ServerSetupRefusesAPathThatIsNotUncAndCopiesTheCentralDatabase()
+        Dim w As New World(registered:=True)
+        Dim unc = "\\" & w.Folder.TrimStart("/"c).Replace("/", "\")
+        Using d As New Dialogs()
+            Dim s = O2007SBUWPro.My.MyProject.Forms.SRVsetupFrm
+            s.Show()
+            s.srvDbPathTxt.Text = w.Folder
+            s.okBtn.PerformClick()
+            s.srvDbPathTxt.Text = unc
+            s.srvBackupPathTxt.Text = unc & "\Backups"
+            s.srvDailyReportChk.Checked = True
+            s.srvEmailAddressTxt.Text = "admin@example.com"
+            s.srvSMTPTxt.Text = "smtp.example.com"
+            s.okBtn.PerformClick()
+            Assert.Equal({"Ooops! You need to enter a UNC path (For example: '\\MachineName\..') where your database will reside. Try again."}, d.Seen)
+        End Using
+        Assert.True(File.Exists(w.Folder & "/xdto.mdb"))
+        Assert.Equal(unc, World.Settings.ServerPath)
+        Assert.True(World.Settings.srvDailyReport)
+        Assert.Equal("smtp.example.com", World.Settings.srvSMTP)
+    End Sub
 End Class
