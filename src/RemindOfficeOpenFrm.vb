@@ -23,7 +23,7 @@ Public Class RemindOfficeOpenFrm
             ' ProcessName has no ".exe" extension, and lowering it makes the match
             ' case-insensitive. Each running instance adds its own row, so two Word processes list
             ' Word twice.
-            Select Case p.ProcessName.ToLower
+            Select Case mainFrm.OpenProcessName(p)
                 Case "winword"
                     oItem = New ListViewItem("Microsoft Word")
                     oAppsList.Items.Add(oItem)

@@ -328,12 +328,22 @@ Partial Public Class mainFrm
             srvDaysToKeep.SelectedItem = My.Settings.DaysToKeep.ToString
         End If
     End Function
+    ''' <summary>
+    ''' The lowered name of a process, or "" for one that ended after the list was taken: it is not open.
+    ''' </summary>
+    Public Shared Function OpenProcessName(ByVal p As Process) As String
+        Try
+            Return p.ProcessName.ToLower
+        Catch ex As InvalidOperationException
+            Return ""
+        End Try
+    End Function
     Public Function TestOpenPrograms() As Boolean
         TestOpenPrograms = False
         Dim anOffice As New Process
         SomethingOpen = False
         For Each anOffice In Process.GetProcesses
-            Select Case anOffice.ProcessName.ToLower
+            Select Case OpenProcessName(anOffice)
                 Case "winword"
                     SomethingOpen = True
                 Case "excel"

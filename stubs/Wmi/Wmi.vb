@@ -30,8 +30,12 @@ Public Class SWbemServices
                 If IO.File.Exists(name) Then items.Add(New CIM_DataFile(name))
             Case "win32_process"
                 For Each p As Process In Process.GetProcesses()
-                    Dim item As New Win32_Process(p)
-                    If name = "" OrElse String.Compare(item.Name, name, True) = 0 Then items.Add(item)
+                    Try
+                        Dim item As New Win32_Process(p)
+                        If name = "" OrElse String.Compare(item.Name, name, True) = 0 Then items.Add(item)
+                    Catch ex As InvalidOperationException
+                        ' The process ended after the list was taken: it is not running.
+                    End Try
                 Next
             Case "win32_networkadapterconfiguration"
                 For Each nic As NetworkInterface In NetworkInterface.GetAllNetworkInterfaces()
