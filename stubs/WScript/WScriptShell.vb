@@ -28,7 +28,7 @@ Public Class WScriptShell
         Dim m As Match = Regex.Match(command, "^\s*(""[^""]*""|\S+)\s*(.*)$")
         Dim file As String = m.Groups(1).Value.Trim(""""c)
         Dim info As New ProcessStartInfo(file, m.Groups(2).Value)
-        If file.ToLower.EndsWith(".exe") Then info = New ProcessStartInfo("mono", """" & file & """ " & m.Groups(2).Value)
+        If file.ToLower.EndsWith(".exe") Then info = New ProcessStartInfo("mono", """" & file.Replace("\", "/") & """ " & m.Groups(2).Value)
         info.UseShellExecute = False
         Return info
     End Function
