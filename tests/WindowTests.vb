@@ -73,6 +73,28 @@ Public Class WindowTests
     End Sub
 
     <Fact>
+    Public Sub OptionsLaunchAtStartupWritesAndRemovesTheRunValue()
+        Dim w As New World(registered:=True)
+        Dim runValue = Function() Microsoft.Win32.Registry.GetValue("HKEY_CURRENT_USER\Software\Microsoft\Windows\CurrentVersion\Run", "Office 2007 Settings Backup Wizard", Nothing)
+        Dim written As Object = Nothing
+        Using d As New Dialogs()
+            Dim f = w.Start()
+            d.Reply(Sub(frm)
+                  Dim o = CType(frm, OptionsFrm)
+                  o.RunAtBootChk.Checked = True
+                  o.ApplyBtn.PerformClick()
+                  written = runValue()
+                  o.RunAtBootChk.Checked = False
+                  o.ApplyBtn.PerformClick()
+                  o.Button1.PerformClick()
+              End Sub)
+            f.OptionsToolStripMenuItem.PerformClick()
+        End Using
+        Assert.NotNull(written)
+        Assert.Null(runValue())
+    End Sub
+
+    <Fact>
     Public Sub StopScheduleAndExitTurnsAutoBackupOffAndCloses()
         Dim w As New World()
         Using d As New Dialogs()

@@ -1,10 +1,12 @@
-' Stand-in for WMI's scripting objects (WbemScripting.SWbemLocator and what its queries return).
+' Stand-in for WMI's scripting objects (WbemScripting.SWbemLocator and what its queries return,
+' and the StdRegProv object of the winmgmts: moniker).
 ' It answers from this machine's own network interfaces and names and serves this machine only:
 ' it commands no other machine, so a connection to any other is refused.
 Imports System.Net.NetworkInformation
 Imports System.Net.Sockets
 Imports System.Runtime.InteropServices
 Imports System.Text.RegularExpressions
+Imports Microsoft.Win32
 
 <ProgId("WbemScripting.SWbemLocator")>
 Public Class SWbemLocator
@@ -14,6 +16,33 @@ Public Class SWbemLocator
             Throw New COMException("The RPC server is unavailable. (" & server & ")")
         End If
         Return New SWbemServices
+    End Function
+End Class
+
+' Stands in for Visual Basic's GetObject, which cannot bind a moniker on Mono: the program's
+' unqualified GetObject finds this module first. It serves WMI's "winmgmts:" moniker of StdRegProv
+' on this machine and hands any other path on to Visual Basic's GetObject.
+Public Module WmiMoniker
+
+    Public Function GetObject(Optional ByVal pathName As String = Nothing, Optional ByVal [class] As String = Nothing) As Object
+        Dim m As Match = Regex.Match(If(pathName, ""), "^winmgmts:(?://|\\\\)([^/\\]*)[/\\]root[/\\]default:StdRegProv$", RegexOptions.IgnoreCase)
+        If Not m.Success Then Return Interaction.GetObject(pathName, [class])
+        Call New SWbemLocator().ConnectServer(m.Groups(1).Value, "root\default")
+        Return New SWbemObject
+    End Function
+End Module
+
+''' <summary>The StdRegProv class of root\default, which reads and writes this machine's registry.</summary>
+<ProgId("WbemScripting.SWbemObject")>
+Public Class SWbemObject
+
+    ''' <summary>Deletes a value (hDefKey is the hive's code): 0 once it is gone, 2 when the key or the value is not there.</summary>
+    Public Function DeleteValue(ByVal hDefKey As Integer, ByVal subKeyName As String, ByVal valueName As String) As Integer
+        Using key As RegistryKey = RegistryKey.OpenBaseKey(CType(hDefKey, RegistryHive), RegistryView.Default).OpenSubKey(subKeyName, True)
+            If key Is Nothing OrElse key.GetValue(valueName) Is Nothing Then Return 2
+            key.DeleteValue(valueName)
+        End Using
+        Return 0
     End Function
 End Class
 
