@@ -2,7 +2,7 @@
 -- MSApplicationID: 0 Office, 1 Access, 2 Small Business Accounting, 3 Excel, 4 Groove, 5 InfoPath,
 -- 6 OneNote, 7 Outlook, 8 PowerPoint, 9 Project, 10 Publisher, 11 Visio, 12 Word.
 -- LocTypeID: 1 under the roaming profile folder, 2 under the local profile folder, 3 a registry key.
-CREATE TABLE BackupTbl (BackupID INTEGER PRIMARY KEY AUTOINCREMENT, MachineID TEXT, UserID TEXT, StatusID INTEGER, BackupType INTEGER, SelectAll INTEGER, BackupPath TEXT, BackupDate TEXT DEFAULT (datetime('now', 'localtime')), Restorable INTEGER DEFAULT 1);
+CREATE TABLE BackupTbl (BackupID INTEGER PRIMARY KEY AUTOINCREMENT, MachineID TEXT, UserID TEXT, StatusID INTEGER, BackupType INTEGER, SelectAll INTEGER, BackupPath TEXT, BackupDate DATETIME DEFAULT (datetime('now', 'localtime')), Restorable INTEGER DEFAULT 1);
 CREATE TABLE BackupDetailsTbl (DetailID INTEGER PRIMARY KEY AUTOINCREMENT, BackupID INTEGER, MachineID TEXT, UserID TEXT, BackupItemID INTEGER, isSelected INTEGER);
 CREATE TABLE BackupDefaultsTbl (MachineID TEXT, UserID TEXT, BackupItemID INTEGER, isSelected INTEGER);
 CREATE TABLE BackupItems (ItemID INTEGER PRIMARY KEY, Option TEXT, isSelected INTEGER, MSApplicationID INTEGER, ItemAffected TEXT, ToolTip TEXT, LocTypeID INTEGER, LocationNotes TEXT);

@@ -37,6 +37,23 @@ Public Class StartTests
     End Sub
 
     <Fact>
+    Public Sub HistoryListsASetFoundAfterABackupAboveItWithDatesInOneFormat()
+        Dim w As New World(registered:=True)
+        Using d As New Dialogs()
+            Dim f = w.Start()
+            f.BackupBtn.PerformClick()
+            Threading.Thread.Sleep(1100)
+            Directory.CreateDirectory(w.Backups & "/" & World.Machine & "/5-1152026/obks")
+            f.RefreshHistoryView()
+            Assert.Equal(2, f.HistoryView.Items.Count)
+            Assert.Equal(w.Backups & "\" & World.Machine & "\5-1152026", f.HistoryView.Items(0).SubItems(5).Text)
+            For Each item As ListViewItem In f.HistoryView.Items
+                Assert.Equal(CStr(CDate(item.SubItems(2).Text)), item.SubItems(2).Text)
+            Next
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub RemoveSelectedDeletesTheSetsRowsAndFolder()
         Dim w As New World(registered:=True)
         Dim setFolder = w.Backups & "/" & World.Machine & "/4-1152026"

@@ -1,8 +1,8 @@
 ' Stand-in for System.Data.OleDb and the Microsoft Jet 4.0 provider, which Mono does not have.
 ' It holds only the members the program calls and hands the work on to SQLite through
 ' Mono.Data.Sqlite, doing for the program's SQL what Jet does: "?" markers are bound by position
-' whatever names the parameters carry, UCASE is Jet's upper case, True is stored as -1, and the
-' database named by Data Source must exist.
+' whatever names the parameters carry, UCASE is Jet's upper case, True is stored as -1, text
+' inserted into a date column is kept as a date, and the database named by Data Source must exist.
 Imports System.Data.Common
 Imports System.IO
 Imports System.Text.RegularExpressions
@@ -83,16 +83,41 @@ Namespace Global.System.Data.OleDb
         Public ReadOnly Property Parameters As New OleDbParameterCollection
 
         ' Jet's UCASE is SQLite's UPPER; each "?" takes the next parameter in the order added.
+        ' Text inserted into a date column is stored as the date it reads as under the current
+        ' culture, in the form of SQLite's datetime(), so it sorts by time and reads back as a Date.
         Private Function Prepare() As SqliteCommand
             Dim sc As New SqliteCommand(Regex.Replace(CommandText, "\bUCASE\s*\(", "UPPER(", RegexOptions.IgnoreCase), Connection.Inner)
+            Dim dateMarkers As List(Of Boolean) = InsertDateMarkers()
             For Each p As OleDbParameter In Parameters
                 Dim v As Object = p.Value
+                Dim d As Date
                 If v Is Nothing Then v = DBNull.Value
                 If TypeOf v Is Boolean Then v = If(CBool(v), -1, 0)
                 If p.OleDbType = OleDbType.Integer AndAlso Not IsDBNull(v) Then v = CInt(v)
+                If sc.Parameters.Count < dateMarkers.Count AndAlso dateMarkers(sc.Parameters.Count) AndAlso TypeOf v Is String AndAlso Date.TryParse(CStr(v), d) Then v = d.ToString("yyyy-MM-dd HH:mm:ss")
                 sc.Parameters.Add(New SqliteParameter With {.Value = v})
             Next
             Return sc
+        End Function
+
+        ' For "insert into table (columns) values (...)", tells of each "?" whether its column is
+        ' declared as a date.
+        Private Function InsertDateMarkers() As List(Of Boolean)
+            Dim markers As New List(Of Boolean)
+            Dim m As Match = Regex.Match(CommandText, "^\s*insert\s+into\s+(\w+)\s*\(([^)]*)\)\s*values\s*\(([^)]*)\)", RegexOptions.IgnoreCase)
+            If Not m.Success Then Return markers
+            Dim columns() As String = m.Groups(2).Value.Split(","c)
+            Dim values() As String = m.Groups(3).Value.Split(","c)
+            For i As Integer = 0 To values.Length - 1
+                If values(i).Trim = "?" Then
+                    Using q As New SqliteCommand("select type from pragma_table_info(?) where name = ? collate nocase", Connection.Inner)
+                        q.Parameters.Add(New SqliteParameter With {.Value = m.Groups(1).Value})
+                        q.Parameters.Add(New SqliteParameter With {.Value = columns(i).Trim})
+                        markers.Add(CStr(q.ExecuteScalar()).ToUpper.Contains("DATE"))
+                    End Using
+                End If
+            Next
+            Return markers
         End Function
 
         Public Function ExecuteNonQuery() As Integer
