@@ -106,16 +106,19 @@ Namespace Global.System.Data.OleDb
             Dim markers As New List(Of Boolean)
             Dim m As Match = Regex.Match(CommandText, "^\s*insert\s+into\s+(\w+)\s*\(([^)]*)\)\s*values\s*\(([^)]*)\)", RegexOptions.IgnoreCase)
             If Not m.Success Then Return markers
+            Dim dateColumns As New HashSet(Of String)(StringComparer.OrdinalIgnoreCase)
+            Using q As New SqliteCommand("select name from pragma_table_info(?) where type like '%DATE%'", Connection.Inner)
+                q.Parameters.Add(New SqliteParameter With {.Value = m.Groups(1).Value})
+                Using r As SqliteDataReader = q.ExecuteReader()
+                    While r.Read()
+                        dateColumns.Add(r.GetString(0))
+                    End While
+                End Using
+            End Using
             Dim columns() As String = m.Groups(2).Value.Split(","c)
             Dim values() As String = m.Groups(3).Value.Split(","c)
             For i As Integer = 0 To values.Length - 1
-                If values(i).Trim = "?" Then
-                    Using q As New SqliteCommand("select type from pragma_table_info(?) where name = ? collate nocase", Connection.Inner)
-                        q.Parameters.Add(New SqliteParameter With {.Value = m.Groups(1).Value})
-                        q.Parameters.Add(New SqliteParameter With {.Value = columns(i).Trim})
-                        markers.Add(CStr(q.ExecuteScalar()).ToUpper.Contains("DATE"))
-                    End Using
-                End If
+                If values(i).Trim = "?" Then markers.Add(dateColumns.Contains(columns(i).Trim))
             Next
             Return markers
         End Function
