@@ -285,6 +285,7 @@ Partial Public Class BackupSelectionsFrm
         Me.Refresh()
 
         myReader.Close()
+        myConnection.Close()
 
     End Function
 
@@ -531,6 +532,7 @@ Partial Public Class BackupSelectionsFrm
         ' isSelected value.
         myCommand.ExecuteNonQuery()
         myCommand.Dispose()
+        myConnection.Close()
         Me.Cursor = Cursors.Default
 
     End Sub

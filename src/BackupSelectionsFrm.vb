@@ -31,6 +31,7 @@ Partial Public Class BackupSelectionsFrm
         If Not My.Computer.FileSystem.DirectoryExists(backupDir) Then
             MsgBox("The backup directory does not exist. Please use Tools|Options to set a valid backups folder.", MsgBoxStyle.Information, "Error: Backups Location does not exist.")
             Me.Cursor = Cursors.Default
+            cn.Close()
             Exit Sub
         Else
             backupPath = backupDir

@@ -51,11 +51,12 @@ Public Class CLIENTsetupFrm
         'Create Browser Dialog
         Dim Browser As New FolderBrowserDialog()
         'Get the path to the Backups folder on the server
-        srvBackupPathTxt.Text = GetNetworkFolders(Browser)
-        ' Nothing is saved on cancel, but the box has already been cleared.
-        If srvBackupPathTxt.Text = "" Then
+        Dim chosenPath As String = GetNetworkFolders(Browser)
+        ' Nothing is saved or shown on cancel.
+        If chosenPath = "" Then
             Exit Sub
         End If
+        srvBackupPathTxt.Text = chosenPath
         'FINISH HIM!!
         My.Settings.srvBackupPath = srvBackupPathTxt.Text
         My.Settings.Save()
@@ -65,11 +66,12 @@ Public Class CLIENTsetupFrm
         'Create Browser Dialog
         Dim Browser As New FolderBrowserDialog()
         'Get the path to the Database on the server
-        srvDbPathTxt.Text = GetNetworkFolders(Browser)
+        Dim chosenPath As String = GetNetworkFolders(Browser)
         ' Same cancel rule as the backup path.
-        If srvDbPathTxt.Text = "" Then
+        If chosenPath = "" Then
             Exit Sub
         End If
+        srvDbPathTxt.Text = chosenPath
         'FINISH HIM!!
         My.Settings.ServerPath = srvDbPathTxt.Text
         My.Settings.Save()
@@ -106,6 +108,7 @@ Public Class CLIENTsetupFrm
                 ' Event ID 2001 and category 1 are fixed for every message.
                 myLog.WriteEntry(Message, EventLogEntryType.Warning, 2001, CType(1, Int16))
             End If
+            myLog.Dispose()
         Catch ex As Exception
             MsgBox("There was a critical error trying to write to the Application Event Log.", vbExclamation, "Office 2007 Settings Backup Error")
             ' A logging failure closes the whole setup form, not just this call.

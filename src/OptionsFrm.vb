@@ -183,12 +183,11 @@ Public Class OptionsFrm
             End If
         End If
 
+        ' RunAtStart follows the Run key, so a failed change leaves it as it was.
         If RunAtBootChk.Checked = True Then
-            My.Settings.RunAtStart = True
-            addToStartUp(True)
+            My.Settings.RunAtStart = addToStartUp(True)
         Else
-            My.Settings.RunAtStart = False
-            addToStartUp(False)
+            My.Settings.RunAtStart = Not addToStartUp(False)
         End If
 
         ' These texts must match the designer items exactly. Any unmatched text leaves autoAction

@@ -5,18 +5,18 @@ Public Class RemindOfficeOpenFrm
 
     End Sub
     Private Sub RemindOfficeOpenFrm_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
-        ' SomethingOpen is cleared here because refreshOappsList only ever sets it to True, never
-        ' back to False.
+        ' SomethingOpen is cleared here as well as in refreshOappsList.
         mainFrm.SomethingOpen = False
         refreshOappsList()
     End Sub
     ''' <summary>
-    ''' Rebuilds the list from the running processes. Any matched Office process name sets
-    ''' mainFrm.SomethingOpen to True.
+    ''' Rebuilds the list from the running processes. mainFrm.SomethingOpen is cleared first, and
+    ''' any matched Office process name sets it to True.
     ''' </summary>
     Function refreshOappsList() As Boolean
         Dim oItem As ListViewItem
         oAppsList.Items.Clear()
+        mainFrm.SomethingOpen = False
         Dim p As New System.Diagnostics.Process
 
         For Each p In System.Diagnostics.Process.GetProcesses

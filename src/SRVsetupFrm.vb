@@ -27,12 +27,12 @@ Public Class SRVsetupFrm
 
     Private Sub selectDbPathBtn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles selectDbPathBtn.Click
         Dim dialog As New FolderBrowserDialog
-        ' A cancelled dialog returns "", which clears the box and leaves the saved setting
-        ' untouched.
-        srvDbPathTxt.Text = GetNetworkFolders(dialog)
-        If srvDbPathTxt.Text = "" Then
+        ' A cancelled dialog returns "", which leaves the box and the saved setting untouched.
+        Dim chosenPath As String = GetNetworkFolders(dialog)
+        If chosenPath = "" Then
             Exit Sub
         End If
+        srvDbPathTxt.Text = chosenPath
         ' The chosen path is saved at once, before the Done button's UNC and existence checks run.
         My.Settings.ServerPath = srvDbPathTxt.Text
         My.Settings.Save()
@@ -41,12 +41,10 @@ Public Class SRVsetupFrm
 
         Try
             Dim fileExists As Boolean = My.Computer.FileSystem.FileExists(My.Settings.ServerPath & "\xdto.mdb")
-            If fileExists Then
-                ' An existing central database is deleted here, so its contents are lost and
-                ' replaced by the blank copy.
-                My.Computer.FileSystem.DeleteFile(My.Settings.ServerPath & "\xdto.mdb")
+            ' An existing central database is kept; the copy is made only where there is none.
+            If Not fileExists Then
+                My.Computer.FileSystem.CopyFile(My.Application.Info.DirectoryPath & "\xdto.mdb", My.Settings.ServerPath & "\xdto.mdb", True)
             End If
-            My.Computer.FileSystem.CopyFile(My.Application.Info.DirectoryPath & "\xdto.mdb", My.Settings.ServerPath & "\xdto.mdb", True)
         Catch ex As Exception
             'Write to the event log
             errorMsg = "Could not create a copy of the Central Database at: " & My.Settings.ServerPath
@@ -98,8 +96,7 @@ Public Class SRVsetupFrm
         My.Settings.srvBackupPath = srvBackupPathTxt.Text
 
         Try
-            ' Only the database path is tested for existence here.
-            Dim directoryExists As Boolean = My.Computer.FileSystem.DirectoryExists(My.Settings.ServerPath)
+            Dim directoryExists As Boolean = My.Computer.FileSystem.DirectoryExists(My.Settings.ServerPath) AndAlso My.Computer.FileSystem.DirectoryExists(My.Settings.srvBackupPath)
             If Not directoryExists Then
                 Me.Cursor = Cursors.Default
                 MsgBox("Directory does not exist! The selected UNC Paths must already exist.", MsgBoxStyle.Exclamation, "Error Encountered")
@@ -107,13 +104,10 @@ Public Class SRVsetupFrm
             End If
 
             Dim fileExists As Boolean = My.Computer.FileSystem.FileExists(My.Settings.ServerPath & "\xdto.mdb")
-            If fileExists Then
-                ' The Done button copies the database again even if Select already did, so any
-                ' existing xdto.mdb at this path is replaced by the blank one from the install
-                ' folder.
-                My.Computer.FileSystem.DeleteFile(My.Settings.ServerPath & "\xdto.mdb")
+            ' An xdto.mdb already at this path, such as one Select copied, is kept as it is.
+            If Not fileExists Then
+                My.Computer.FileSystem.CopyFile(My.Application.Info.DirectoryPath & "\xdto.mdb", My.Settings.ServerPath & "\xdto.mdb", True)
             End If
-            My.Computer.FileSystem.CopyFile(My.Application.Info.DirectoryPath & "\xdto.mdb", My.Settings.ServerPath & "\xdto.mdb", True)
         Catch ex As Exception
             Me.Cursor = Cursors.Default
             MsgBox("Create Central Database Error: " & Err.Description, MsgBoxStyle.Exclamation, "Error Encountered")
@@ -121,7 +115,7 @@ Public Class SRVsetupFrm
         End Try
 
         ' The email fields are checked only after the database copy, so a missing address exits
-        ' with the database already replaced but the new settings not yet saved.
+        ' with the database already copied but the new settings not yet saved.
         If srvDailyReportChk.Checked Then
             If srvEmailAddressTxt.Text = "" Then
                 MsgBox("Ooops! We're going to need an email address and SMTP address in order to send daily reports.", MsgBoxStyle.Information, "Ooops, that won't work!")
@@ -186,6 +180,7 @@ Public Class SRVsetupFrm
                 ' Write to the Event Log
                 myEventLog.WriteEntry(item, EventLogEntryType.Warning, log_me, EventType)
             End If
+            myEventLog.Dispose()
 
         Catch MyEventLogError As Exception
             MsgBox("There was a critical error trying to write to the Application Event Log.", MsgBoxStyle.Exclamation, "Office 2007 Settings Backup Error")
@@ -226,10 +221,11 @@ Public Class SRVsetupFrm
 
     Private Sub selectBackupPathBtn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles selectBackupPathBtn.Click
         Dim dialog As New FolderBrowserDialog
-        srvBackupPathTxt.Text = GetNetworkFolders(dialog)
-        If srvBackupPathTxt.Text = "" Then
+        Dim chosenPath As String = GetNetworkFolders(dialog)
+        If chosenPath = "" Then
             Exit Sub
         End If
+        srvBackupPathTxt.Text = chosenPath
         My.Settings.srvBackupPath = srvBackupPathTxt.Text
         My.Settings.Save()
     End Sub
@@ -320,7 +316,7 @@ Public Class SRVsetupFrm
         Me.Panel2.BackColor = Color.AliceBlue
     End Sub
 
-    Private Sub Label6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label6.Click
+    Private Sub Label6_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label6.MouseHover
         Me.Panel3.BackColor = Color.AliceBlue
     End Sub
 

@@ -97,137 +97,140 @@ Public Class importFrm
 
         Me.Cursor = Cursors.WaitCursor
         dbcon.Open()
-        For Each row In My.Computer.FileSystem.GetDirectories(bfolder)
-            ' rp is reset for each machine and set so one marker never carries over to the next
-            ' folder.
-            rp = False
-            machid = My.Computer.FileSystem.GetName(row)
-            For Each subr In My.Computer.FileSystem.GetDirectories(bfolder & "\" & machid)
+        Try
+            For Each row In My.Computer.FileSystem.GetDirectories(bfolder)
+                ' rp is reset for each machine and set so one marker never carries over to the next
+                ' folder.
                 rp = False
-                bkname = My.Computer.FileSystem.GetName(subr)
-                ' The set folder's creation time becomes BackupDate. CStr formats it with the
-                ' current culture.
-                td = My.Computer.FileSystem.GetDirectoryInfo(subr).CreationTime
+                machid = My.Computer.FileSystem.GetName(row)
+                For Each subr In My.Computer.FileSystem.GetDirectories(bfolder & "\" & machid)
+                    rp = False
+                    bkname = My.Computer.FileSystem.GetName(subr)
+                    ' The set folder's creation time becomes BackupDate. CStr formats it with the
+                    ' current culture.
+                    td = My.Computer.FileSystem.GetDirectoryInfo(subr).CreationTime
 
-                For Each row3 In My.Computer.FileSystem.GetDirectories(bfolder & "\" & machid & "\" & bkname, FileIO.SearchOption.SearchTopLevelOnly)
-                    ' After a marker is found, the remaining subfolders of this set are skipped.
-                    If rp = False Then
-                        subfolder = row3
-                        bd = My.Computer.FileSystem.GetName(subfolder)
-                        If bd = "obks" Then
-                            rp = True
-                        End If
-                        Dim sep As Integer = -1
-                        ' InStr is 1-based and returns 0 when there is no dash, so names without
-                        ' one are ignored.
-                        sep = InStr(bd, "-")
-                        If sep > 0 Then
-
-                            Dim bdn As String = Mid(bd, 1, sep - 1)
-                            ' Takes only the two characters after the dash, so "7-BUxyz" also
-                            ' matches.
-                            Dim bdt As String = Mid(bd, sep + 1, 2)
-
-                            If bdn <> "" Then
-                                If IsNumeric(bdn) Then
-                                    If bdt = "BU" Then rp = True
-                                End If
+                    For Each row3 In My.Computer.FileSystem.GetDirectories(bfolder & "\" & machid & "\" & bkname, FileIO.SearchOption.SearchTopLevelOnly)
+                        ' After a marker is found, the remaining subfolders of this set are skipped.
+                        If rp = False Then
+                            subfolder = row3
+                            bd = My.Computer.FileSystem.GetName(subfolder)
+                            If bd = "obks" Then
+                                rp = True
                             End If
+                            Dim sep As Integer = -1
+                            ' InStr is 1-based and returns 0 when there is no dash, so names without
+                            ' one are ignored.
+                            sep = InStr(bd, "-")
+                            If sep > 0 Then
 
+                                Dim bdn As String = Mid(bd, 1, sep - 1)
+                                ' Takes only the two characters after the dash, so "7-BUxyz" also
+                                ' matches.
+                                Dim bdt As String = Mid(bd, sep + 1, 2)
+
+                                If bdn <> "" Then
+                                    If IsNumeric(bdn) Then
+                                        If bdt = "BU" Then rp = True
+                                    End If
+                                End If
+
+                            End If
                         End If
-                    End If
-                Next
+                    Next
 
-                If rp Then
-                    ' This is set before the catalogue check, so sets that were already recorded
-                    ' still count as found.
-                    foundbkset = True
+                    If rp Then
+                        ' This is set before the catalogue check, so sets that were already recorded
+                        ' still count as found.
+                        foundbkset = True
 
-                    cmdSet = New OleDbCommand
-                    cmdSet.Connection = dbcon
-                    ' Matching on machine, user and full path keeps a repeated import of the same
-                    ' folder from adding duplicate rows.
-                    exeSQL = "Select * from BackupTbl a where a.MachineID = ? and a.UserID = ? and a.BackupPath = ? "
-                    cmdSet.CommandText = exeSQL
-                    cmdSet.CommandType = CommandType.Text
-                    cmdSet.Parameters.AddWithValue("@MachineID", machid)
-                    cmdSet.Parameters.AddWithValue("@UserID", tmpArr(1))
-                    cmdSet.Parameters.AddWithValue("@BackupPath", bfolder & "\" & machid & "\" & bkname)
-
-                    rdr = cmdSet.ExecuteReader
-
-                    If rdr.HasRows Then
-                        bkinserted = True
-                    Else
-                        bkinserted = False
-                    End If
-
-                    rdr.Close()
-                    cmdSet.Dispose()
-
-                    If bkinserted = False Then
                         cmdSet = New OleDbCommand
                         cmdSet.Connection = dbcon
-                        exeSQL = "insert into BackupTbl (MachineID, UserID, StatusID, BackupType, SelectAll, BackupPath, BackupDate, Restorable) Values (?, ?, 1, 0, 1, ?, ?,1)"
-
+                        ' Matching on machine, user and full path keeps a repeated import of the same
+                        ' folder from adding duplicate rows.
+                        exeSQL = "Select * from BackupTbl a where a.MachineID = ? and a.UserID = ? and a.BackupPath = ? "
                         cmdSet.CommandText = exeSQL
                         cmdSet.CommandType = CommandType.Text
                         cmdSet.Parameters.AddWithValue("@MachineID", machid)
                         cmdSet.Parameters.AddWithValue("@UserID", tmpArr(1))
                         cmdSet.Parameters.AddWithValue("@BackupPath", bfolder & "\" & machid & "\" & bkname)
-                        cmdSet.Parameters.AddWithValue("@BackupDate", CStr(td))
-                        cmdSet.ExecuteNonQuery()
-                        cmdSet.Dispose()
-
-                        cmdSet = New OleDbCommand
-                        cmdSet.Connection = dbcon
-                        ' Takes the just-inserted row's ID as the highest BackupID for this
-                        ' machine and user.
-                        exeSQL = "Select Max(BackupID) as maxID from BackupTbl a where a.MachineID = ? and a.UserID = ? "
-                        cmdSet.CommandText = exeSQL
-                        cmdSet.CommandType = CommandType.Text
-                        cmdSet.Parameters.AddWithValue("@MachineID", machid)
-                        cmdSet.Parameters.AddWithValue("@UserID", tmpArr(1))
 
                         rdr = cmdSet.ExecuteReader
 
                         If rdr.HasRows Then
-                            While rdr.Read()
-                                bkID = rdr.Item("maxID")
-                            End While
+                            bkinserted = True
+                        Else
+                            bkinserted = False
                         End If
 
                         rdr.Close()
                         cmdSet.Dispose()
 
-                        cmdSet = New OleDbCommand
-                        cmdSet.Connection = dbcon
-                        ' bkID comes from the database read above, not from the user. Every
-                        ' BackupItems row except option BUALL (case-insensitive) is copied with
-                        ' its default isSelected. MachineID here is this computer's name, not the
-                        ' folder's.
-                        exeSQL = "insert into BackupDetailsTbl (BackupID, MachineID, UserID, BackupItemID, isSelected) select " & bkID & " as BackupID, ? as MachineID, ? as UserID, ItemID, isSelected from BackupItems where UCASE(Option) <> 'BUALL' "
-                        cmdSet.CommandText = exeSQL
-                        cmdSet.CommandType = CommandType.Text
-                        cmdSet.Parameters.AddWithValue("@MachineID", mname)
-                        cmdSet.Parameters.AddWithValue("@UserID", tmpArr(1))
-                        cmdSet.ExecuteNonQuery()
-                        cmdSet.Dispose()
+                        If bkinserted = False Then
+                            cmdSet = New OleDbCommand
+                            cmdSet.Connection = dbcon
+                            exeSQL = "insert into BackupTbl (MachineID, UserID, StatusID, BackupType, SelectAll, BackupPath, BackupDate, Restorable) Values (?, ?, 1, 0, 1, ?, ?,1)"
 
-                        cmdSet = New OleDbCommand
-                        cmdSet.Connection = dbcon
-                        ' -1 is Jet's True. Item 31 is always marked selected for imported sets.
-                        exeSQL = "update BackupDetailsTbl set isSelected = -1 where BackupID = " & bkID & " and BackupItemID = 31"
-                        cmdSet.CommandText = exeSQL
-                        cmdSet.CommandType = CommandType.Text
-                        cmdSet.ExecuteNonQuery()
-                        cmdSet.Dispose()
+                            cmdSet.CommandText = exeSQL
+                            cmdSet.CommandType = CommandType.Text
+                            cmdSet.Parameters.AddWithValue("@MachineID", machid)
+                            cmdSet.Parameters.AddWithValue("@UserID", tmpArr(1))
+                            cmdSet.Parameters.AddWithValue("@BackupPath", bfolder & "\" & machid & "\" & bkname)
+                            cmdSet.Parameters.AddWithValue("@BackupDate", CStr(td))
+                            cmdSet.ExecuteNonQuery()
+                            cmdSet.Dispose()
+
+                            cmdSet = New OleDbCommand
+                            cmdSet.Connection = dbcon
+                            ' Takes the just-inserted row's ID as the highest BackupID for this
+                            ' machine and user.
+                            exeSQL = "Select Max(BackupID) as maxID from BackupTbl a where a.MachineID = ? and a.UserID = ? "
+                            cmdSet.CommandText = exeSQL
+                            cmdSet.CommandType = CommandType.Text
+                            cmdSet.Parameters.AddWithValue("@MachineID", machid)
+                            cmdSet.Parameters.AddWithValue("@UserID", tmpArr(1))
+
+                            rdr = cmdSet.ExecuteReader
+
+                            If rdr.HasRows Then
+                                While rdr.Read()
+                                    bkID = rdr.Item("maxID")
+                                End While
+                            End If
+
+                            rdr.Close()
+                            cmdSet.Dispose()
+
+                            cmdSet = New OleDbCommand
+                            cmdSet.Connection = dbcon
+                            ' bkID comes from the database read above, not from the user. Every
+                            ' BackupItems row except option BUALL (case-insensitive) is copied with
+                            ' its default isSelected, under the folder's machine like the set's row.
+                            exeSQL = "insert into BackupDetailsTbl (BackupID, MachineID, UserID, BackupItemID, isSelected) select " & bkID & " as BackupID, ? as MachineID, ? as UserID, ItemID, isSelected from BackupItems where UCASE(Option) <> 'BUALL' "
+                            cmdSet.CommandText = exeSQL
+                            cmdSet.CommandType = CommandType.Text
+                            cmdSet.Parameters.AddWithValue("@MachineID", machid)
+                            cmdSet.Parameters.AddWithValue("@UserID", tmpArr(1))
+                            cmdSet.ExecuteNonQuery()
+                            cmdSet.Dispose()
+
+                            cmdSet = New OleDbCommand
+                            cmdSet.Connection = dbcon
+                            ' -1 is Jet's True. Item 31 is always marked selected for imported sets.
+                            exeSQL = "update BackupDetailsTbl set isSelected = -1 where BackupID = " & bkID & " and BackupItemID = 31"
+                            cmdSet.CommandText = exeSQL
+                            cmdSet.CommandType = CommandType.Text
+                            cmdSet.ExecuteNonQuery()
+                            cmdSet.Dispose()
+
+                        End If
 
                     End If
-
-                End If
+                Next
             Next
-        Next
+        Finally
+            dbcon.Close()
+        End Try
         Me.Cursor = Cursors.Default
 
 

@@ -165,6 +165,7 @@ Public Class WindowTests
         Dim office = Process.Start(w.Folder & "/POWERPNT", "60")
         Dim listed As New List(Of String)
         Dim listedAfterRetry As Integer = -1
+        Dim retryEnabledAfterRetry As Boolean = True
         Try
             Using d As New Dialogs()
                 Dim f = w.Start()
@@ -179,11 +180,13 @@ Public Class WindowTests
                             office.WaitForExit()
                             r.retryBtn.PerformClick()
                             listedAfterRetry = r.oAppsList.Items.Count
+                            retryEnabledAfterRetry = r.retryBtn.Enabled
                             r.okBtn.PerformClick()
                         End Sub)
                 O2007SBUWPro.My.MyProject.Forms.RemindOfficeOpenFrm.ShowDialog(f)
                 Assert.Equal({"Microsoft PowerPoint"}, listed)
                 Assert.Equal(0, listedAfterRetry)
+                Assert.False(retryEnabledAfterRetry)
                 f.retryBtn.PerformClick()
                 Assert.True(f.BackupBtn.Enabled)
                 Assert.False(f.retryBtn.Visible)
@@ -194,7 +197,7 @@ Public Class WindowTests
     End Sub
 
     <Fact>
-    Public Sub ServerSetupRefusesAPathThatIsNotUncAndCopiesTheCentralDatabase()
+    Public Sub ServerSetupRefusesAPathThatIsNotUncAndCopiesTheCentralDatabaseWhereThereIsNone()
         Dim w As New World(registered:=True)
         Dim unc = "\\" & w.Folder.TrimStart("/"c).Replace("/", "\")
         Using d As New Dialogs()
@@ -214,5 +217,15 @@ Public Class WindowTests
         Assert.Equal(unc, World.Settings.ServerPath)
         Assert.True(World.Settings.srvDailyReport)
         Assert.Equal("smtp.example.com", World.Settings.srvSMTP)
+        File.WriteAllText(w.Folder & "/xdto.mdb", "in use")
+        Using d As New Dialogs()
+            Dim s = O2007SBUWPro.My.MyProject.Forms.SRVsetupFrm
+            s.Show()
+            s.srvDbPathTxt.Text = unc
+            s.srvBackupPathTxt.Text = unc & "\Backups"
+            s.okBtn.PerformClick()
+            Assert.Empty(d.Seen)
+        End Using
+        Assert.Equal("in use", File.ReadAllText(w.Folder & "/xdto.mdb"))
     End Sub
 End Class
