@@ -40,11 +40,12 @@ Partial Public Class mainFrm
     Public Function OpenHelp(ByVal CurrentState As Boolean) As Boolean
 
         Try
-            ' When the help file is open, its window is closed and the same Process object is
-            ' started again below.
+            ' When the help file is open, its window is closed and nothing is started; p_Exited
+            ' then clears IsMyHelpFileOpen.
             If CurrentState Then
                 '// Our .chm file is already open. Close it here.
                 p.CloseMainWindow()
+                Return True
             Else
                 '// Initialize the help window.
                 p = New Process()

@@ -83,6 +83,7 @@ Partial Public Class mainFrm
             If Len(My.Settings.srvBackupPath) <= 3 Then
                 MsgBox("You can not use a root folder to perform your backup.", MsgBoxStyle.Exclamation, "Error: Root Path Selected")
                 Me.Cursor = Cursors.Default
+                cn.Close()
                 Exit Sub
             End If
 
@@ -93,6 +94,7 @@ Partial Public Class mainFrm
             If My.Computer.FileSystem.DirectoryExists(BackupPath) = False Then
                 MsgBox("The backup directory does not exist. Please use Tools|Options to set a valid backups folder.", MsgBoxStyle.Information, "Error: Backups Location does not exist.")
                 Me.Cursor = Cursors.Default
+                cn.Close()
                 Exit Sub
             End If
 
@@ -511,6 +513,7 @@ Partial Public Class mainFrm
         Catch ex As Exception
             ' The BackupTbl row stays at status 0 and InProgressID is not reset, so the next run
             ' continues with this same backup.
+            cn.Close()
             Dim BackupErrMsg As String
             BackupErrMsg = My.Resources.BackupFailure
             WriteToEventLog(BackupErrMsg)

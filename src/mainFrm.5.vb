@@ -85,7 +85,10 @@ Partial Public Class mainFrm
             Next
 
             ' A zero from restorableID means there is nothing to restore.
-            If restoreID = 0 Then Exit Sub
+            If restoreID = 0 Then
+                Me.Cursor = Cursors.Default
+                Exit Sub
+            End If
 
             ' Month, day and year are joined without padding, so 3/7/2009 gives "372009". An empty
             ' shortDate makes CDate throw, which goes to the Catch block.
@@ -327,6 +330,7 @@ Partial Public Class mainFrm
                 oReader.Close()
 
                 oCmd.Dispose()
+                oConn.Close()
 
                 ' The restore counts as successful when at least one item was restored. Zero
                 ' restored items logs RestoreFailure.
@@ -372,6 +376,8 @@ Partial Public Class mainFrm
             ProgressBarBR.Value = 0
 
         Catch ex As Exception
+            If oReader IsNot Nothing Then oReader.Close()
+            oConn.Close()
 
             Dim EventText As String = My.Resources.RestoreFailure
             WriteToEventLog(EventText)

@@ -5,7 +5,7 @@ Partial Public Class mainFrm
 
     ''' <summary>
     ''' Records any backup folders on the server share that BackupTbl does not yet hold for the
-    ''' current user, then rebuilds HistoryView from BackupTbl.
+    ''' current user, then rebuilds HistoryView from BackupTbl. Returns True once it is rebuilt.
     ''' </summary>
     Public Function RefreshHistoryView() As Boolean
 
@@ -158,7 +158,7 @@ Partial Public Class mainFrm
                     oleDbInsertCmd.CommandText = sqlString
                     oleDbInsertCmd.CommandType = CommandType.Text
                     oleDbInsertCmd.Parameters.AddWithValue("@BackupID", CInt(srvBackupID))
-                    oleDbInsertCmd.Parameters.AddWithValue("@MachineID", machineName)
+                    oleDbInsertCmd.Parameters.AddWithValue("@MachineID", machineBackupFolders)
                     oleDbInsertCmd.Parameters.AddWithValue("@UserID", userNames(1))
 
                     oleDbInsertCmd.ExecuteNonQuery()
@@ -354,7 +354,7 @@ Partial Public Class mainFrm
 
         cnnCnnStr.Close()
 
-        Return RefreshHistoryView
+        Return True
 
     End Function
 

@@ -237,8 +237,9 @@ Partial Public Class mainFrm
             'PathAppData and PathProfiles contain variables -- not hard-coded paths..
             My.Settings.InstalledOStiny = "XP"
         Else
-            ' For other systems PathAppData and PathProfiles stay "", and those empty strings are
-            ' stored in settings and in the registry.
+            ' Other systems take this user's application data folders as the system reports them.
+            PathAppData = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & "\Microsoft"
+            PathProfiles = Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData) & "\Microsoft\Office"
             My.Settings.InstalledOStiny = "Other"
         End If
         'Default path is always appdata\microsoft\templates\...

@@ -224,7 +224,7 @@ Partial Public Class mainFrm
         If ByPassOpenApps Then
             If My.Settings.AutoBackup Then
                 SSAXToolStripMenuItem.Enabled = True
-                If My.Settings.NextBackupDate.ToShortDateString = "1/1/0001" Then
+                If My.Settings.NextBackupDate.Date = Date.MinValue Then
                     NextBackupDateLbl.Text = "Not Configured"
                     AutoBackupTimer.Enabled = False
                 Else
@@ -243,7 +243,7 @@ Partial Public Class mainFrm
                 If My.Settings.AutoBackup Then
 
                     SSAXToolStripMenuItem.Enabled = True
-                    If My.Settings.NextBackupDate.ToShortDateString = "1/1/0001" Then
+                    If My.Settings.NextBackupDate.Date = Date.MinValue Then
                         NextBackupDateLbl.Text = "Not Configured"
                         AutoBackupTimer.Enabled = False
                     Else

@@ -50,6 +50,12 @@ Public Class RestoreAndScheduleTests
         Using d As New Dialogs()
             Dim f = w.Start()
             World.Settings.AutoBackup = True
+            Dim culture = Threading.Thread.CurrentThread.CurrentCulture
+            Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-GB")
+            f.ConfigureWindowOptions()
+            Threading.Thread.CurrentThread.CurrentCulture = culture
+            Assert.Equal("Not Configured", f.NextBackupDateLbl.Text)
+            Assert.False(f.AutoBackupTimer.Enabled)
             World.Settings.Schedule = 1
             World.Settings.SchedulePart2 = "3"
             World.Settings.SchedulePart3 = "AM"

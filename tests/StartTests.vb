@@ -17,6 +17,12 @@ Public Class StartTests
             Assert.Equal(w.Roaming, World.Settings.FullProfilePath)
             Assert.False(f.BackupBtn.Enabled)
         End Using
+        Dim other As New World()
+        World.Settings.InstalledOS = "Microsoft Windows 7 Professional"
+        Using d As New Dialogs()
+            other.Start()
+            Assert.Equal(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & "\Microsoft", World.Settings.FullProfilePath)
+        End Using
     End Sub
 
     <Fact>
