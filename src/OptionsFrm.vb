@@ -37,8 +37,8 @@ Public Class OptionsFrm
     End Function
 
     ''' <summary>
-    ''' Adds or removes the Run entry for this user. It returns False only when an exception is
-    ''' thrown.
+    ''' Adds or removes the Run entry for this user. It returns False when an exception is thrown
+    ''' or StdRegProv reports that the value was not deleted.
     ''' </summary>
     Function addToStartUp(ByVal yourChoice As Boolean) As Boolean
         Dim ReturnValue As Boolean = False
@@ -67,7 +67,7 @@ Public Class OptionsFrm
                     iReturn = oReg.DeleteValue(&H80000001, strKeyPath, titleText)
                 End If
             End If
-            ReturnValue = True
+            ReturnValue = (iReturn = 0)
         Catch ex As Exception
             ReturnValue = False
         End Try
