@@ -5,8 +5,6 @@ Public Class RemindOfficeOpenFrm
 
     End Sub
     Private Sub RemindOfficeOpenFrm_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
-        ' SomethingOpen is cleared here as well as in refreshOappsList.
-        mainFrm.SomethingOpen = False
         refreshOappsList()
     End Sub
     ''' <summary>

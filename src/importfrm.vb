@@ -88,7 +88,6 @@ Public Class importFrm
         Dim exeSQL As String = ""
         Dim tmpArr() As String = Split(My.User.Name, "\")
         Dim rdr As OleDbDataReader
-        Dim mname As String = My.Computer.Name
 
         bfolder = BackupLocationTxt.Text
 
