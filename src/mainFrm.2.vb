@@ -49,6 +49,7 @@ Partial Public Class mainFrm
                 ' them.
                 MyEventLog.WriteEntry(myEventLogString, EventLogEntryType.Warning, 2001, CShort(1))
             End If
+            MyEventLog.Dispose()
             Return True
         Catch ex As Exception
             ' Any failure, from source creation through the write, ends here. The user is told,

@@ -121,33 +121,35 @@ Partial Public Class mainFrm
 
                 If xMsgResponse = MsgBoxResult.Yes Then
                     xdtoconn.Open()
-                    xSQLcmd = New OleDbCommand
-                    xSQLcmd.Connection = xdtoconn
-                    ' Details rows are deleted before the backuptbl row they belong to.
-                    xSQL = "delete from backupdetailstbl where BackupID = ?"
-                    xSQLcmd.CommandText = xSQL
-                    xSQLcmd.CommandType = CommandType.Text
-                    ' OLE DB binds "?" placeholders by position, not by name. The ID text is
-                    ' converted to an integer.
-                    xSQLcmd.Parameters.Add("@BackupID", OleDbType.Integer).Value = xBackupIDStr
-                    xSQLcmd.ExecuteNonQuery()
-                    xSQLcmd.Dispose()
-                    xSQLcmd = New OleDbCommand
-                    xSQLcmd.Connection = xdtoconn
-                    xSQL = "delete from backuptbl where BackupID = ?"
-                    xSQLcmd.CommandText = xSQL
-                    xSQLcmd.CommandType = CommandType.Text
-                    xSQLcmd.Parameters.Add("@BackupID", OleDbType.Integer).Value = xBackupIDStr
-                    xSQLcmd.ExecuteNonQuery()
-                    xSQLcmd.Dispose()
+                    Try
+                        xSQLcmd = New OleDbCommand
+                        xSQLcmd.Connection = xdtoconn
+                        ' Details rows are deleted before the backuptbl row they belong to.
+                        xSQL = "delete from backupdetailstbl where BackupID = ?"
+                        xSQLcmd.CommandText = xSQL
+                        xSQLcmd.CommandType = CommandType.Text
+                        ' OLE DB binds "?" placeholders by position, not by name. The ID text is
+                        ' converted to an integer.
+                        xSQLcmd.Parameters.Add("@BackupID", OleDbType.Integer).Value = xBackupIDStr
+                        xSQLcmd.ExecuteNonQuery()
+                        xSQLcmd.Dispose()
+                        xSQLcmd = New OleDbCommand
+                        xSQLcmd.Connection = xdtoconn
+                        xSQL = "delete from backuptbl where BackupID = ?"
+                        xSQLcmd.CommandText = xSQL
+                        xSQLcmd.CommandType = CommandType.Text
+                        xSQLcmd.Parameters.Add("@BackupID", OleDbType.Integer).Value = xBackupIDStr
+                        xSQLcmd.ExecuteNonQuery()
+                        xSQLcmd.Dispose()
 
-                    ' The folder is removed only after both deletes succeed. A missing folder is
-                    ' skipped.
-                    If My.Computer.FileSystem.DirectoryExists(xDetailsResponce2) Then
-                        My.Computer.FileSystem.DeleteDirectory(xDetailsResponce2, FileIO.DeleteDirectoryOption.DeleteAllContents)
-                    End If
-
-                    xdtoconn.Close()
+                        ' The folder is removed only after both deletes succeed. A missing folder is
+                        ' skipped.
+                        If My.Computer.FileSystem.DirectoryExists(xDetailsResponce2) Then
+                            My.Computer.FileSystem.DeleteDirectory(xDetailsResponce2, FileIO.DeleteDirectoryOption.DeleteAllContents)
+                        End If
+                    Finally
+                        xdtoconn.Close()
+                    End Try
                     RefreshHistoryView()
                 End If
             End If

@@ -415,18 +415,21 @@ Partial Public Class mainFrm
         Dim SQLstr As String = ""
 
         oConn.Open()
-        oCmdBuilder = New OleDbCommand
-        oCmdBuilder.Connection = oConn
+        Try
+            oCmdBuilder = New OleDbCommand
+            oCmdBuilder.Connection = oConn
 
-        ' OleDb binds "?" placeholders by position, so the AddWithValue calls must stay in
-        ' MachineID, UserID order.
-        SQLstr = " delete from BackupTbl where MachineID = ? and UserID = ? and StatusID = 0"
-        oCmdBuilder.CommandText = SQLstr
-        oCmdBuilder.CommandType = CommandType.Text
-        oCmdBuilder.Parameters.AddWithValue("MachineID", My.Computer.Name)
-        oCmdBuilder.Parameters.AddWithValue("UserID", uDTOName(1))
-        oCmdBuilder.ExecuteNonQuery()
-        oConn.Close()
+            ' OleDb binds "?" placeholders by position, so the AddWithValue calls must stay in
+            ' MachineID, UserID order.
+            SQLstr = " delete from BackupTbl where MachineID = ? and UserID = ? and StatusID = 0"
+            oCmdBuilder.CommandText = SQLstr
+            oCmdBuilder.CommandType = CommandType.Text
+            oCmdBuilder.Parameters.AddWithValue("MachineID", My.Computer.Name)
+            oCmdBuilder.Parameters.AddWithValue("UserID", uDTOName(1))
+            oCmdBuilder.ExecuteNonQuery()
+        Finally
+            oConn.Close()
+        End Try
 
         oCmdBuilder = Nothing
 
