@@ -1,4 +1,0 @@
-Partial Class BackupSelectionsFrm
-    Inherits System.Windows.Forms.Form
-
-End Class
