@@ -3,7 +3,7 @@
 ''' </summary>
 Public Class HelpFrm
 
-    Private Sub MyHelp_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub HelpFrm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
     End Sub
 

@@ -144,8 +144,8 @@ Public Class SRVsetupFrm
         Try
             ' The integer is passed as the event ID and the Short as the category, both unchanged
             ' on every entry.
-            Dim log_me As Integer = 2001
-            Dim EventType As Short = 1
+            Dim EventID As Integer = 2001
+            Dim EventCategory As Short = 1
             Dim item As String = ItemToWrite
 
             Dim haveSpace As Boolean = False
@@ -178,7 +178,7 @@ Public Class SRVsetupFrm
             'Only continue if we have space available.
             If haveSpace Then
                 ' Write to the Event Log
-                myEventLog.WriteEntry(item, EventLogEntryType.Warning, log_me, EventType)
+                myEventLog.WriteEntry(item, EventLogEntryType.Warning, EventID, EventCategory)
             End If
             myEventLog.Dispose()
 

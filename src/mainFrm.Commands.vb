@@ -98,7 +98,7 @@ Partial Public Class mainFrm
 
     End Sub
 
-    Private Sub PrintPreviewBtn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RemoveSelectedBtn.Click
+    Private Sub RemoveSelectedBtn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RemoveSelectedBtn.Click
         'Remove backups from the Database. 
         For Each eachItem As ListViewItem In HistoryView.Items
             ' Each selected item gets its own confirmation prompt.
@@ -109,13 +109,13 @@ Partial Public Class mainFrm
                 xSQLcmd = New OleDbCommand
                 Dim xSQL As String = ""
                 Dim xMsgResponse As Object
-                Dim xDetailsResponce2 As String
-                Dim xFolder As String
+                Dim xBackupFolder As String
+                Dim xMachineID As String
                 Dim xBackupIDStr As String
 
-                xFolder = eachItem.SubItems(7).Text
+                xMachineID = eachItem.SubItems(7).Text
                 ' Column 5 holds the folder that is deleted along with the database rows.
-                xDetailsResponce2 = eachItem.SubItems(5).Text
+                xBackupFolder = eachItem.SubItems(5).Text
                 xBackupIDStr = eachItem.SubItems(0).Text
                 xMsgResponse = MsgBox("Are you sure you want to remove the selected backup set?", MsgBoxStyle.YesNo, "Warning!")
 
@@ -144,8 +144,8 @@ Partial Public Class mainFrm
 
                         ' The folder is removed only after both deletes succeed. A missing folder is
                         ' skipped.
-                        If My.Computer.FileSystem.DirectoryExists(xDetailsResponce2) Then
-                            My.Computer.FileSystem.DeleteDirectory(xDetailsResponce2, FileIO.DeleteDirectoryOption.DeleteAllContents)
+                        If My.Computer.FileSystem.DirectoryExists(xBackupFolder) Then
+                            My.Computer.FileSystem.DeleteDirectory(xBackupFolder, FileIO.DeleteDirectoryOption.DeleteAllContents)
                         End If
                     Finally
                         xdtoconn.Close()
@@ -163,7 +163,7 @@ Partial Public Class mainFrm
 
     End Sub
 
-    Private Sub LogViewerFrm_HelpRequested(ByVal sender As Object, ByVal hlpevent As System.Windows.Forms.HelpEventArgs) Handles Me.HelpRequested
+    Private Sub mainFrm_HelpRequested(ByVal sender As Object, ByVal hlpevent As System.Windows.Forms.HelpEventArgs) Handles Me.HelpRequested
     End Sub
     Private Sub BackupBtn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BackupBtn.Click
 

@@ -26,14 +26,14 @@ Partial Public Class mainFrm
         Dim btnType As String
         Dim backupStatusID As String
         Dim backupStatus As Object
-        Dim bID As Integer
+        Dim restorable As Integer
 
         Dim dateCreated As String
         Dim lstItem As ListViewItem
 
-        Dim cnnCnnStr As OleDbConnection
+        Dim cnn As OleDbConnection
         Dim oleDbInsertCmd As OleDbCommand, cmd As OleDbCommand
-        cnnCnnStr = New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & _
+        cnn = New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & _
             My.Settings.ServerPath & _
             "\xdto.mdb;Persist Security Info=True")
         oleDbInsertCmd = New OleDbCommand
@@ -57,7 +57,7 @@ Partial Public Class mainFrm
         'First clear the current ListView to make sure all are refreshed if latest is selected
         HistoryView.Items.Clear()
 
-        cnnCnnStr.Open()
+        cnn.Open()
 
         ' The share is laid out as server path\machine folder\date folder, and each date folder
         ' counts as one backup.
@@ -71,7 +71,7 @@ Partial Public Class mainFrm
                 ' The backup date comes from the folder's creation time, not from its name.
                 backupDate = My.Computer.FileSystem.GetDirectoryInfo(dateDirs).CreationTime
                 oleDbInsertCmd = New OleDbCommand
-                oleDbInsertCmd.Connection = cnnCnnStr
+                oleDbInsertCmd.Connection = cnn
 
                 ' OleDb binds ? placeholders by position, so parameters must be added in the same
                 ' order as the placeholders. Parameter names are ignored.
@@ -101,7 +101,7 @@ Partial Public Class mainFrm
                 If Not exists Then
 
                     oleDbInsertCmd = New OleDbCommand
-                    oleDbInsertCmd.Connection = cnnCnnStr
+                    oleDbInsertCmd.Connection = cnn
 
                     ' New rows are stored as status 1 (Success), type 0 (Manual) and Restorable 1,
                     ' as decoded further down.
@@ -123,7 +123,7 @@ Partial Public Class mainFrm
                     'First retrieve the BackupID to link records to each other.
 
                     oleDbInsertCmd = New OleDbCommand
-                    oleDbInsertCmd.Connection = cnnCnnStr
+                    oleDbInsertCmd.Connection = cnn
 
                     ' The highest BackupID for this machine and user is taken as the row just
                     ' inserted. This holds only while IDs grow and nothing else inserts for the
@@ -148,7 +148,7 @@ Partial Public Class mainFrm
                     'Now we will add the records into the Backup Detail table
 
                     oleDbInsertCmd = New OleDbCommand
-                    oleDbInsertCmd.Connection = cnnCnnStr
+                    oleDbInsertCmd.Connection = cnn
 
                     ' Copies every BackupItems row except the one whose Option is BUALL. UCASE
                     ' makes that match ignore case.
@@ -168,7 +168,7 @@ Partial Public Class mainFrm
                     'Now we will update the Other Documents item to show selected.
                     oleDbInsertCmd = New OleDbCommand
 
-                    oleDbInsertCmd.Connection = cnnCnnStr
+                    oleDbInsertCmd.Connection = cnn
 
                     ' Access stores True as -1.
                     sqlString = "update BackupDetailsTbl set isSelected = -1 " &
@@ -190,7 +190,7 @@ Partial Public Class mainFrm
 
         cmd = New OleDbCommand
         oleDbInsertCmd = New OleDbCommand
-        oleDbInsertCmd.Connection = cnnCnnStr
+        oleDbInsertCmd.Connection = cnn
 
         sqlString = "Select a.* from BackupTbl a "
         ' When ProductToInstall is 1, only this computer's rows for the current user are listed.
@@ -211,8 +211,8 @@ Partial Public Class mainFrm
         Dim dtStr As String = ""
         Dim prevMachine As String = ""
         Dim isBackupPathExists As Boolean = False
-        Dim getspace As String = ""
-        bID = 1
+        Dim restorableText As String = ""
+        restorable = 1
 
         If reader.HasRows = True Then
 
@@ -234,7 +234,7 @@ Partial Public Class mainFrm
                 backupPath = reader("BackupPath")
                 machineID = reader("MachineID")
                 ' Multiplying by 1 turns the field into a number for the comparisons below.
-                bID = reader("Restorable") * 1
+                restorable = reader("Restorable") * 1
 
                 If Not machineID = prevMachine Then
                     iCt = 0
@@ -287,7 +287,7 @@ Partial Public Class mainFrm
 
                 ' "Yes" needs both Restorable = 1 and the folder still on disk. Any other
                 ' Restorable value shows "No" without checking the disk.
-                If bID = 1 Then
+                If restorable = 1 Then
                     If My.Computer.FileSystem.DirectoryExists(machineFolders) Then
                         isBackupPathExists = True
 
@@ -301,10 +301,10 @@ Partial Public Class mainFrm
                 End If
 
                 If isBackupPathExists = True Then
-                    getspace = "Yes"
+                    restorableText = "Yes"
 
                 Else
-                    getspace = "No"
+                    restorableText = "No"
 
                 End If
 
@@ -318,7 +318,7 @@ Partial Public Class mainFrm
                 lstItem.SubItems.Add(backupStatus)
                 lstItem.SubItems.Add(btnType)
                 lstItem.SubItems.Add(backupPath)
-                lstItem.SubItems.Add(getspace)
+                lstItem.SubItems.Add(restorableText)
                 lstItem.SubItems.Add(machineID)
 
                 If isBackupPathExists = True Then
@@ -352,7 +352,7 @@ Partial Public Class mainFrm
         reader.Close()
         oleDbInsertCmd.Dispose()
 
-        cnnCnnStr.Close()
+        cnn.Close()
 
         Return True
 

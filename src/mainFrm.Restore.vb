@@ -56,9 +56,9 @@ Partial Public Class mainFrm
         Dim OLV As ListViewItem
         Dim iMsgbox As Integer
         Dim sCreationTime As String
-        Dim BackupInPin, deptFilePath, FileNameToStore, strBackupFolder, regFileName As String
-        Dim RosterId As Integer
-        Dim BackupLocationNotes As String
+        Dim BackupInPin, LocalFileFolder, FileNameToStore, strBackupFolder, regFileName As String
+        Dim MSApplicationID As Integer
+        Dim regImportFileName As String
         Dim CurrentLocation As Integer
         Dim LocalFolderPath, BackupMyDocs, BackupStyle, BackupAddIn As String
 
@@ -127,7 +127,7 @@ Partial Public Class mainFrm
                     ' Multiplying by 1 makes the field numeric. LocTypeID picks the restore kind:
                     ' 1 under FullProfilePath, 2 under LocalProfilePath, 3 a registry file.
                     CurrentLocation = oReader("LocTypeID") * 1
-                    RosterId = oReader("MSApplicationID") * 1
+                    MSApplicationID = oReader("MSApplicationID") * 1
                     BackupInPin = ""
                     strBackupFolder = ""
                     LocalFolderPath = ""
@@ -135,16 +135,16 @@ Partial Public Class mainFrm
                     BackupAddIn = ""
                     regFileName = ""
                     BackupStyle = ""
-                    BackupLocationNotes = ""
+                    regImportFileName = ""
                     FileNameToStore = ""
-                    deptFilePath = ""
+                    LocalFileFolder = ""
 
                     ' Rows with isSelected 0 are skipped. The rest are restored only when
                     ' CheckAppAbility accepts their MSApplicationID.
                     If oReader("isSelected") * 1 = 0 Then
                         appFound = False
                     Else
-                        appFound = CheckAppAbility(RosterId)
+                        appFound = CheckAppAbility(MSApplicationID)
                     End If
 
                     If appFound Then
@@ -186,7 +186,7 @@ Partial Public Class mainFrm
                                     ' "C:\P\Office". LocalFolderPath is always built with a
                                     ' backslash, so InStrRev is never 0 here.
                                     FileNameToStore = Mid(LocalFolderPath, InStrRev(LocalFolderPath, "\") + 1, Len(LocalFolderPath))
-                                    deptFilePath = Mid(LocalFolderPath, 1, InStrRev(LocalFolderPath, "\") - 1)
+                                    LocalFileFolder = Mid(LocalFolderPath, 1, InStrRev(LocalFolderPath, "\") - 1)
                                     StatusTxt.Text = "Status: Backing up MS Office 2007 Settings (Item: FPF|" & ItemCode & ")"
                                     StatusStrip1.Refresh()
                                     ProgressBarBR.PerformStep()
@@ -196,10 +196,10 @@ Partial Public Class mainFrm
                                     If Mid(FileNameToStore, 1, 1) = "*" Then
                                         If My.Computer.FileSystem.DirectoryExists(strBackupFolder) Then
 
-                                            If My.Computer.FileSystem.DirectoryExists(deptFilePath) Then
+                                            If My.Computer.FileSystem.DirectoryExists(LocalFileFolder) Then
                                                 For Each foundFile As String In My.Computer.FileSystem.GetFiles(
                                                 strBackupFolder, Microsoft.VisualBasic.FileIO.SearchOption.SearchTopLevelOnly, FileNameToStore)
-                                                    My.Computer.FileSystem.CopyFile(foundFile, deptFilePath & "\" & My.Computer.FileSystem.GetName(foundFile), True)
+                                                    My.Computer.FileSystem.CopyFile(foundFile, LocalFileFolder & "\" & My.Computer.FileSystem.GetName(foundFile), True)
                                                     restoredcount = restoredcount + 1
                                                 Next
                                             End If
@@ -209,7 +209,7 @@ Partial Public Class mainFrm
                                         If My.Computer.FileSystem.DirectoryExists(strBackupFolder) Then
                                             If My.Computer.FileSystem.FileExists(strBackupFolder & "\" & FileNameToStore) Then
 
-                                                If My.Computer.FileSystem.DirectoryExists(deptFilePath) Then
+                                                If My.Computer.FileSystem.DirectoryExists(LocalFileFolder) Then
 
                                                     ' Copies to the full original path and replaces any
                                                     ' existing file.
@@ -243,7 +243,7 @@ Partial Public Class mainFrm
                                     End If
                                 Else
                                     FileNameToStore = Mid(LocalFolderPath, InStrRev(LocalFolderPath, "\") + 1, Len(LocalFolderPath))
-                                    deptFilePath = Mid(LocalFolderPath, 1, InStrRev(LocalFolderPath, "\") - 1)
+                                    LocalFileFolder = Mid(LocalFolderPath, 1, InStrRev(LocalFolderPath, "\") - 1)
                                     StatusTxt.Text = "Status: Backing up MS Office 2007 Settings (Item: FPF|" & ItemCode & ")"
                                     StatusStrip1.Refresh()
                                     ProgressBarBR.PerformStep()
@@ -251,11 +251,11 @@ Partial Public Class mainFrm
 
                                         If My.Computer.FileSystem.DirectoryExists(strBackupFolder) Then
 
-                                            If My.Computer.FileSystem.DirectoryExists(deptFilePath) Then
+                                            If My.Computer.FileSystem.DirectoryExists(LocalFileFolder) Then
 
                                                 For Each foundFile As String In My.Computer.FileSystem.GetFiles(
                                                 strBackupFolder, Microsoft.VisualBasic.FileIO.SearchOption.SearchTopLevelOnly, FileNameToStore)
-                                                    My.Computer.FileSystem.CopyFile(foundFile, deptFilePath & "\" & My.Computer.FileSystem.GetName(foundFile), True)
+                                                    My.Computer.FileSystem.CopyFile(foundFile, LocalFileFolder & "\" & My.Computer.FileSystem.GetName(foundFile), True)
                                                     restoredcount = restoredcount + 1
                                                 Next
                                             End If
@@ -266,7 +266,7 @@ Partial Public Class mainFrm
 
                                             If My.Computer.FileSystem.FileExists(strBackupFolder & "\" & FileNameToStore) Then
 
-                                                If My.Computer.FileSystem.DirectoryExists(deptFilePath) Then
+                                                If My.Computer.FileSystem.DirectoryExists(LocalFileFolder) Then
 
                                                     My.Computer.FileSystem.CopyFile(strBackupFolder & "\" & FileNameToStore, LocalFolderPath, True)
                                                     restoredcount = restoredcount + 1
@@ -284,7 +284,7 @@ Partial Public Class mainFrm
                                 ' the "obks" subfolder.
                                 strBackupFolder = defFolder & "\obks"
                                 regFileName = oReader("BackupItemID") & "-" & oReader("Option") & ".obk"
-                                BackupLocationNotes = oReader("BackupItemID") & "-" & oReader("Option") & ".reg"
+                                regImportFileName = oReader("BackupItemID") & "-" & oReader("Option") & ".reg"
                                 StatusTxt.Text = "Status: Backing up MS Office 2007 Settings (Item: OBK|" & BackupStyle & ")"
                                 StatusStrip1.Refresh()
                                 ProgressBarBR.PerformStep()
@@ -306,15 +306,15 @@ Partial Public Class mainFrm
                                         ' RenameFile takes a bare name, not a path. The file gets
                                         ' a .reg extension for the import and is renamed back to
                                         ' .obk afterwards.
-                                        My.Computer.FileSystem.RenameFile(strBackupFolder & "\" & regFileName, BackupLocationNotes)
-                                        regStr = "regedit /s " & """" & strBackupFolder & "\" & BackupLocationNotes & """"
+                                        My.Computer.FileSystem.RenameFile(strBackupFolder & "\" & regFileName, regImportFileName)
+                                        regStr = "regedit /s " & """" & strBackupFolder & "\" & regImportFileName & """"
                                         ' Window style 0 hides regedit and True waits for it to
                                         ' exit, so the rename back cannot happen while the file is
                                         ' still being read. The /s switch suppresses regedit's
                                         ' prompts. The exit code in objResult is not checked, so
                                         ' the item counts either way.
                                         objResult = objShell.Run(regStr, 0, True)
-                                        My.Computer.FileSystem.RenameFile(strBackupFolder & "\" & BackupLocationNotes, regFileName)
+                                        My.Computer.FileSystem.RenameFile(strBackupFolder & "\" & regImportFileName, regFileName)
                                         restoredcount = restoredcount + 1
                                     End If
 
@@ -408,30 +408,30 @@ Partial Public Class mainFrm
     ''' </summary>
     Private Sub mainFrm_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
 
-        Dim uDTOName() As String = Split(My.User.Name, "\")
-        Dim oCmdBuilder As OleDbCommand
+        Dim userArray() As String = Split(My.User.Name, "\")
+        Dim oCmd As OleDbCommand
         Dim oConn As OleDbConnection = New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & My.Settings.ServerPath & "\xdto.mdb;Persist Security Info=True")
-        oCmdBuilder = New OleDbCommand
+        oCmd = New OleDbCommand
         Dim SQLstr As String = ""
 
         oConn.Open()
         Try
-            oCmdBuilder = New OleDbCommand
-            oCmdBuilder.Connection = oConn
+            oCmd = New OleDbCommand
+            oCmd.Connection = oConn
 
             ' OleDb binds "?" placeholders by position, so the AddWithValue calls must stay in
             ' MachineID, UserID order.
             SQLstr = " delete from BackupTbl where MachineID = ? and UserID = ? and StatusID = 0"
-            oCmdBuilder.CommandText = SQLstr
-            oCmdBuilder.CommandType = CommandType.Text
-            oCmdBuilder.Parameters.AddWithValue("MachineID", My.Computer.Name)
-            oCmdBuilder.Parameters.AddWithValue("UserID", uDTOName(1))
-            oCmdBuilder.ExecuteNonQuery()
+            oCmd.CommandText = SQLstr
+            oCmd.CommandType = CommandType.Text
+            oCmd.Parameters.AddWithValue("MachineID", My.Computer.Name)
+            oCmd.Parameters.AddWithValue("UserID", userArray(1))
+            oCmd.ExecuteNonQuery()
         Finally
             oConn.Close()
         End Try
 
-        oCmdBuilder = Nothing
+        oCmd = Nothing
 
         ' With AutoBackup on, closing only hides the form and cancels the close so it keeps
         ' running, unless ForceClose is set. With AutoBackup off, the close proceeds normally.

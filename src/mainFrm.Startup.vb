@@ -437,7 +437,7 @@ Partial Public Class mainFrm
     ''' </summary>
     Public Function addToStartUp(ByVal yourChoice As Boolean) As Boolean
         addToStartUp = False
-        Dim retrnal As Integer
+        Dim iReturn As Integer
         Dim appName As String
         Dim appPath As String
         Dim objKeyPath As String
@@ -469,7 +469,7 @@ Partial Public Class mainFrm
 
                     ' -2147483647 is &H80000001, the StdRegProv code for HKEY_CURRENT_USER. It
                     ' matches the hive read in objKeyPath.
-                    retrnal = objWMIService.DeleteValue(-2147483647, keyPath, appName)
+                    iReturn = objWMIService.DeleteValue(-2147483647, keyPath, appName)
                 End If
             End If
             addToStartUp = True
