@@ -85,7 +85,6 @@ Public Class CLIENTsetupFrm
     Public Function WriteToEventLog(ByVal ItemToWrite As String) As Boolean
         Try
             Dim CanWriteToLog As Boolean = False
-            Dim Message As String = ItemToWrite
             If Not EventLog.SourceExists(sSource, sMachine) Then
                 ' Any exception here or below ends in the Catch, which closes the form.
                 EventLog.CreateEventSource(mySourceData)
@@ -106,7 +105,7 @@ Public Class CLIENTsetupFrm
             End If
             If CanWriteToLog Then
                 ' Event ID 2001 and category 1 are fixed for every message.
-                myLog.WriteEntry(Message, EventLogEntryType.Warning, 2001, CType(1, Int16))
+                myLog.WriteEntry(ItemToWrite, EventLogEntryType.Warning, 2001, CType(1, Int16))
             End If
             myLog.Dispose()
         Catch ex As Exception

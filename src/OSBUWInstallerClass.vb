@@ -55,16 +55,16 @@ Imports System.Xml
         ' With no resolver, external references such as DTDs are not fetched during load.
         xDoc.XmlResolver = Nothing
         xDoc.Load(config.FullName)
-        Dim foundZero As Boolean = False
+        Dim foundSetting As Boolean = False
         For Each xNode As XmlNode In xDoc.Item("configuration").Item("applicationSettings").Item("O2007SBUWPro.My.MySettings")
             If xNode.Name = "setting" AndAlso xNode.Attributes.GetNamedItem("name").Value = "ProductToInstall" Then
                 ' FirstChild is the setting's value element, and every matching setting gets the
                 ' new text.
                 xNode.FirstChild.InnerText = sProductToInstall
-                foundZero = True
+                foundSetting = True
             End If
         Next
-        If (Not foundZero) Then
+        If (Not foundSetting) Then
             Throw New System.Configuration.Install.InstallException("Config file did not contain a ProductToInstall section")
         End If
         ' This is reached only after a match, so the file is never rewritten without the new

@@ -146,7 +146,6 @@ Public Class SRVsetupFrm
             ' on every entry.
             Dim EventID As Integer = 2001
             Dim EventCategory As Short = 1
-            Dim item As String = ItemToWrite
 
             Dim haveSpace As Boolean = False
 
@@ -178,7 +177,7 @@ Public Class SRVsetupFrm
             'Only continue if we have space available.
             If haveSpace Then
                 ' Write to the Event Log
-                myEventLog.WriteEntry(item, EventLogEntryType.Warning, EventID, EventCategory)
+                myEventLog.WriteEntry(ItemToWrite, EventLogEntryType.Warning, EventID, EventCategory)
             End If
             myEventLog.Dispose()
 

@@ -92,7 +92,7 @@ Public Class importFrm
         bfolder = BackupLocationTxt.Text
 
 
-        bdate = CStr(DatePart(DateInterval.Month, Today)) & CStr(DatePart(DateInterval.Day, Today)) & CStr(DatePart(DateInterval.Year, Today))
+        bdate = DatePart(DateInterval.Month, Today) & DatePart(DateInterval.Day, Today) & DatePart(DateInterval.Year, Today)
 
         Me.Cursor = Cursors.WaitCursor
         dbcon.Open()

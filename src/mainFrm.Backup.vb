@@ -479,10 +479,8 @@ Partial Public Class mainFrm
             Select Case BackupStatus
                 Case 1
                     BackupMsg = My.Resources.BackupSuccess
-                    BackupMsg = My.Resources.BackupSuccess
                     WriteToEventLog(BackupMsg)
                 Case 2
-                    BackupMsg = My.Resources.BackupFailure
                     BackupMsg = My.Resources.BackupFailure
                     WriteToEventLog(BackupMsg)
             End Select
@@ -514,9 +512,7 @@ Partial Public Class mainFrm
             ' The BackupTbl row stays at status 0 and InProgressID is not reset, so the next run
             ' continues with this same backup.
             cn.Close()
-            Dim BackupErrMsg As String
-            BackupErrMsg = My.Resources.BackupFailure
-            WriteToEventLog(BackupErrMsg)
+            WriteToEventLog(My.Resources.BackupFailure)
             Me.Cursor = Cursors.Default
 
             StatusTxt.Text = "Status: Last Backup Failed."

@@ -59,7 +59,7 @@ Partial Public Class mainFrm
             p.EnableRaisingEvents = True
             ' Exited is delivered on the form's UI thread, so p_Exited updates the flag on that
             ' thread.
-            p.SynchronizingObject = CType(Me, System.ComponentModel.ISynchronizeInvoke)
+            p.SynchronizingObject = Me
             p.StartInfo.FileName = My.Application.Info.DirectoryPath + "\osbuwHelp.chm"
             p.Start()
 
@@ -70,12 +70,9 @@ Partial Public Class mainFrm
         Catch ex As Exception
             ' On failure the error is logged and shown, and IsMyHelpFileOpen keeps its previous
             ' value.
-            Dim result As Boolean = False
-            Dim eventDescription As String = My.Resources.Resources.HelpFileFailure
-            Me.WriteToEventLog(eventDescription)
+            Me.WriteToEventLog(My.Resources.HelpFileFailure)
             MsgBox("Error: " + Err.Description, MsgBoxStyle.Exclamation, "Error Encountered")
-            result = False
-            Return result
+            Return False
         End Try
 
     End Function
@@ -94,7 +91,7 @@ Partial Public Class mainFrm
             End Using
         End Using
 
-        stringToPrint = Replace(documentContents, vbTab, vbTab)
+        stringToPrint = documentContents
 
     End Sub
 

@@ -19,7 +19,6 @@ Partial Public Class mainFrm
     Public Function WriteToEventLog(ByVal ItemToWrite As String) As Boolean
         Try
             Dim bAdmin As Boolean = False
-            Dim myEventLogString As String = ItemToWrite
 
             ' The source only needs creating once; later calls skip straight to opening the log.
             If Not System.Diagnostics.EventLog.SourceExists(sSource, sMachine) Then
@@ -47,7 +46,7 @@ Partial Public Class mainFrm
             If bAdmin Then
                 ' Event ID 2001 and category 1 are fixed, so every entry from this method shares
                 ' them.
-                MyEventLog.WriteEntry(myEventLogString, EventLogEntryType.Warning, 2001, CShort(1))
+                MyEventLog.WriteEntry(ItemToWrite, EventLogEntryType.Warning, 2001, CShort(1))
             End If
             MyEventLog.Dispose()
             Return True

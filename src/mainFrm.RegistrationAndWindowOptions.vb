@@ -230,7 +230,7 @@ Partial Public Class mainFrm
                 Else
                     NextBackupDateLbl.Text = My.Settings.NextBackupDate
                     AutoBackupTimer.Enabled = True
-                    AutoBackupTimer.Interval = "5000"
+                    AutoBackupTimer.Interval = 5000
                 End If
 
             Else
@@ -250,7 +250,7 @@ Partial Public Class mainFrm
                         NextBackupDateLbl.Text = My.Settings.NextBackupDate
 
                         AutoBackupTimer.Enabled = True
-                        AutoBackupTimer.Interval = "5000"
+                        AutoBackupTimer.Interval = 5000
                     End If
 
                 Else

@@ -92,7 +92,7 @@ Partial Public Class mainFrm
 
             ' Month, day and year are joined without padding, so 3/7/2009 gives "372009". An empty
             ' shortDate makes CDate throw, which goes to the Catch block.
-            DayMonth = CStr(DatePart(DateInterval.Month, CDate(shortDate))) & CStr(DatePart(DateInterval.Day, CDate(shortDate))) & CStr(DatePart(DateInterval.Year, CDate(shortDate)))
+            DayMonth = DatePart(DateInterval.Month, CDate(shortDate)) & DatePart(DateInterval.Day, CDate(shortDate)) & DatePart(DateInterval.Year, CDate(shortDate))
 
             defFolder = UserProfilePathDir
 
@@ -338,8 +338,7 @@ Partial Public Class mainFrm
 
                     StatusTxt.Text = "Status: Writing to the event log.."
                     StatusStrip1.Refresh()
-                    Dim EventText As String = My.Resources.RestoreSuccess
-                    WriteToEventLog(EventText)
+                    WriteToEventLog(My.Resources.RestoreSuccess)
                     ProgressBarBR.Value = 100
                     StatusTxt.Text = "Status: Restore Completed Successfully."
                     StatusStrip1.Refresh()
@@ -353,8 +352,7 @@ Partial Public Class mainFrm
                     StatusTxt.Text = "Status: Writing to the event log.."
                     StatusStrip1.Refresh()
 
-                    Dim EventText As String = My.Resources.RestoreFailure
-                    WriteToEventLog(EventText)
+                    WriteToEventLog(My.Resources.RestoreFailure)
                     ProgressBarBR.Value = 100
                     StatusTxt.Text = "Status: Restore Failed."
                     StatusStrip1.Refresh()
@@ -379,8 +377,7 @@ Partial Public Class mainFrm
             If oReader IsNot Nothing Then oReader.Close()
             oConn.Close()
 
-            Dim EventText As String = My.Resources.RestoreFailure
-            WriteToEventLog(EventText)
+            WriteToEventLog(My.Resources.RestoreFailure)
             Me.Cursor = Cursors.Default
             StatusTxt.Text = "Status: Last Restore Failed."
             StatusStrip1.Refresh()

@@ -343,7 +343,7 @@ Partial Public Class mainFrm
 
         End If
         OpSysTxt.Text = My.Settings.InstalledOS & " " & My.Settings.InstalledOSV
-        strSystemDrive = My.Computer.FileSystem.SpecialDirectories.MyDocuments.ToString
+        strSystemDrive = My.Computer.FileSystem.SpecialDirectories.MyDocuments
 
         ' Values are stored per account name under HKEY_LOCAL_MACHINE. The same user name in two
         ' domains shares one key. SetValue throws if the process has no write access to that hive.
