@@ -1,7 +1,7 @@
 Imports System.IO
 Imports Microsoft.Win32
 
-''' <summary>Backing up (job 3), behind the licence.</summary>
+''' <summary>Backing up, behind the licence.</summary>
 Public Class BackupTests
 
     <Fact>
@@ -23,7 +23,7 @@ Public Class BackupTests
     End Sub
 End Class
 
-''' <summary>Restoring a set (job 4), behind the licence, and the scheduled backup (job 10).</summary>
+''' <summary>Restoring a set, behind the licence, and the scheduled backup.</summary>
 Public Class RestoreAndScheduleTests
 
     <Fact>

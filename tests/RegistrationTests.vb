@@ -1,6 +1,6 @@
 Imports Program = O2007SBUWPro.My.MyProject
 
-''' <summary>Registering a code, against the registration server stand-in (job 2).</summary>
+''' <summary>Registering a code, against the registration server stand-in.</summary>
 Public Class RegistrationTests
 
     <Fact>

@@ -1,7 +1,7 @@
 Imports System.IO
 Imports O2007SBUWPro
 
-''' <summary>Start, the backup history and removing a set (jobs 1, 5, 6 and 16).</summary>
+''' <summary>Start, the backup history and removing a set.</summary>
 Public Class StartTests
 
     <Fact>

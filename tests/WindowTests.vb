@@ -1,7 +1,7 @@
 Imports System.IO
 Imports O2007SBUWPro
 
-''' <summary>The main window's dialogs and exits (jobs 7, 8, 9, 11 and 18).</summary>
+''' <summary>The main window's dialogs and exits.</summary>
 Public Class WindowTests
 
     <Fact>
